@@ -1,0 +1,3 @@
+Public Class EditarPredio
+
+End Class

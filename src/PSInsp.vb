@@ -1,0 +1,3 @@
+Public Class PSInsp
+
+End Class

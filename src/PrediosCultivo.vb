@@ -1,0 +1,3 @@
+Public Class PrediosCultivo
+
+End Class

@@ -1,0 +1,6 @@
+Public Class Productores
+
+    Public Sub IrPredios()
+    End Sub
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Verificacion
+
+End Class
