@@ -10,4 +10,15 @@ Public Class LoginTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub IngresaATransaccionesYSaleALogin()
+        EnPrograma(Sub()
+                       F.Login.ComboBoxModulo.SelectedIndex = 2
+                       F.Login.MenuItem1.PerformClick()
+                       Assert.True(F.Transacciones.Visible And Not F.Login.Visible)
+                       F.Transacciones.MenuItem2.PerformClick()
+                       Assert.True(F.Login.Visible And Not F.Transacciones.Visible)
+                   End Sub)
+    End Sub
+
 End Class
