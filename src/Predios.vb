@@ -80,6 +80,7 @@ Public Class Predios
 
     End Sub
     Public Sub irPS()
+        resolucion = New SizeF(CurrentAutoScaleDimensions.Width / 96, CurrentAutoScaleDimensions.Height / 96)
         BasePS.TextBoxPro.Text = TextBoxNomPro.Text
         ' Grid columns are read by position: 0 is the plot code, 1 its name, 2 its area.
         BasePS.TextBoxPre.Text = DataGrid1(DataGrid1.CurrentRowIndex, 1)
