@@ -284,8 +284,8 @@ Public Class Predios
                 da.Fill(ds)
 
                 EditarPredio.TextBoxUdepartamento.Text = ds.Tables(0).Rows(0).Item(0).ToString
-                EditarPredio.TextBoxUdistrito.Text = ds.Tables(0).Rows(0).Item(1).ToString
-                EditarPredio.TextBoxUprovincia.Text = ds.Tables(0).Rows(0).Item(2).ToString
+                EditarPredio.TextBoxUprovincia.Text = ds.Tables(0).Rows(0).Item(1).ToString
+                EditarPredio.TextBoxUdistrito.Text = ds.Tables(0).Rows(0).Item(2).ToString
 
                 cmd.CommandText = "SELECT TDEPARTAMENTOS.NOMB_DPTO_DPT, TPROVINCIAS.NOMB_PROV_TPR, TDISTRITOS.NOMB_DIST_TDI FROM TDEPARTAMENTOS, TPROVINCIAS, " & _
                                  " TDISTRITOS, PREDIOS_PADRON " & _

@@ -7,6 +7,9 @@ Imports System.Linq
 Imports System.Reflection
 Imports System.Threading
 
+' The tests share the two database files, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Module Ui
 
     ' The program's own default form instances (My.Forms of SVegetal.exe).
