@@ -113,8 +113,6 @@ Public Class EditarPredio
                 db.Close()
 
                 MessageBox.Show("Registro Guardado...")
-                ' The plot now exists, so a further Grabar updates it.
-                Me.Text = "Editar Predio."
             Catch ex As Exception
                 MessageBox.Show(ex.ToString())
             End Try
