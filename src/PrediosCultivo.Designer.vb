@@ -199,9 +199,9 @@ Partial Class PrediosCultivo
         'ComboBoxNivel
         '
         Me.ComboBoxNivel.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
-        Me.ComboBoxNivel.Items.Add("1 Bajo")
-        Me.ComboBoxNivel.Items.Add("2 Medio")
-        Me.ComboBoxNivel.Items.Add("3 Alto")
+        Me.ComboBoxNivel.Items.Add("B Bajo")
+        Me.ComboBoxNivel.Items.Add("M Medio")
+        Me.ComboBoxNivel.Items.Add("A Alto")
         Me.ComboBoxNivel.Location = New System.Drawing.Point(86, 129)
         Me.ComboBoxNivel.Name = "ComboBoxNivel"
         Me.ComboBoxNivel.Size = New System.Drawing.Size(150, 19)

@@ -1,0 +1,99 @@
+Imports System.Data.SqlServerCe
+
+Public Class PrediosCultivoTests
+
+    ' Logs in for "Predios Seleccionados" and opens BasePS for plot 1500000001 of producer
+    ' 1000000001. The Predios part stands in for Productores.IrPredios (to use it once merged).
+    Private Sub AbrirCultivos()
+        F.Login.TextBoxContraseña.Text = "demo"
+        F.Login.MenuItem1.PerformClick()
+        Dim da As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {.Connection = New SqlCeConnection With {.ConnectionString = F.Login.coneccion1}}}
+        da.SelectCommand.CommandText = "SELECT CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE FROM PREDIOS_PADRON WHERE CODI_PROD_PRO=@prod ORDER BY CODI_PRED_PRE"
+        da.SelectCommand.Parameters.AddWithValue("@prod", "1000000001")
+        Dim ds As New DataSet
+        da.Fill(ds)
+        F.Predios.TextBoxCodPro.Text = "1000000001"
+        F.Predios.TextBoxNomPro.Text = "Quispe Mamani Juan"
+        F.Predios.DataGrid1.DataSource = ds.Tables(0)
+        F.Productores.Hide()
+        F.Predios.Show()
+        F.Predios.DataGrid1.CurrentRowIndex = 0
+        Assert.Equal("1500000001", F.Predios.DataGrid1(0, 0))
+        Pulsar(F.Predios, "ButtonModulo")
+        Assert.True(F.BasePS.Visible)
+    End Sub
+
+    ' Opens BuscaCultivos with one of PrediosCultivo's buttons and picks the crop found by name
+    ' (with a year and period when it asks for them). The button's refill of a searched grid makes
+    ' BuscaCultivos ask for the year and period at once for "Cultivo Anterior": that box is answered.
+    Private Sub Elegir(ByVal boton As String, ByVal nombre As String, Optional ByVal periodo As String = "")
+        Mensajes(Sub() Pulsar(F.PrediosCultivo, boton))
+        Assert.True(F.BuscaCultivos.Visible)
+        Assert.False(F.PrediosCultivo.Visible)
+        Assert.Equal(periodo <> "", F.BuscaCultivos.TextBoxPeriodo.Visible)
+        If periodo <> "" Then
+            F.BuscaCultivos.ComboBoxAño.SelectedIndex = 20
+            F.BuscaCultivos.TextBoxPeriodo.Text = periodo
+        End If
+        F.BuscaCultivos.TextBoxNom.Text = nombre
+        F.BuscaCultivos.DataGrid1.CurrentRowIndex = 0
+        F.BuscaCultivos.MenuItem1.PerformClick()
+        Assert.True(F.PrediosCultivo.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub GrabaListaYEditaUnCultivo()
+        EnPrograma(Sub()
+                       AbrirCultivos()
+                       Pulsar(F.BasePS, "Button1")
+                       Elegir("Button1", "Zea")
+                       Assert.Equal("Cultivo Principal", F.BuscaCultivos.Text)
+                       F.PrediosCultivo.ComboBoxCultivar.SelectedIndex = 1
+                       F.PrediosCultivo.TextBoxArea.Text = "1.5"
+                       F.PrediosCultivo.ComboBoxNivel.SelectedIndex = 1
+                       F.PrediosCultivo.ComboBoxExplot.SelectedIndex = 2
+                       Elegir("Button2", "Sol", "Verano")
+                       F.PrediosCultivo.ComboBoxCultivarAnte.SelectedIndex = 1
+                       Elegir("Button3", "Man")
+                       Elegir("Button4", "Sol")
+                       Assert.Equal("Registro Guardado...|El registro ya fue guardado...", Mensajes(Sub()
+                                                                                                        F.PrediosCultivo.MenuItem1.PerformClick()
+                                                                                                        F.PrediosCultivo.MenuItem1.PerformClick()
+                                                                                                    End Sub))
+                       F.PrediosCultivo.MenuItem2.PerformClick()
+                       Assert.True(F.BasePS.Visible)
+                       Dim lista As DataTable = F.BasePS.DataGrid1.DataSource
+                       Assert.Equal(2, lista.Rows.Count)
+                       Assert.Equal({"2", "Zea mays-Maíz", "1.5"}, {lista.Rows(1)(0).ToString, lista.Rows(1)(1).ToString, lista.Rows(1)(2).ToString})
+
+                       F.BasePS.DataGrid1.CurrentRowIndex = 1
+                       Pulsar(F.BasePS, "Button2")
+                       Assert.Equal("Registro Cultivo E", F.PrediosCultivo.Text)
+                       Assert.Equal("Morado", F.PrediosCultivo.ComboBoxCultivar.Text.Split(" "c)(0))
+                       Assert.True(F.PrediosCultivo.ComboBoxCultivar.Text.EndsWith(" 002"))
+                       Assert.Equal({"M Medio", "Zea mays- Maíz", "0002", "Solanum tuberosum- Papa", "2010", "Verano", "0003", "Mangifera indica- Mango", "0002"},
+                                    {F.PrediosCultivo.ComboBoxNivel.Text, F.PrediosCultivo.TextBoxNomCul.Text, F.PrediosCultivo.TextBoxCodCulAnt.Text, F.PrediosCultivo.TextBoxCulAnt.Text,
+                                     F.PrediosCultivo.TextBoxCAaño.Text, F.PrediosCultivo.TextBoxCAperiodo.Text, F.PrediosCultivo.TextBoxCodCulCir1.Text, F.PrediosCultivo.TextBoxCulCir1.Text, F.PrediosCultivo.TextBoxCodCulCir2.Text})
+                       Assert.True(F.PrediosCultivo.ComboBoxCultivarAnte.Text.EndsWith(" 002"))
+                       Assert.True(F.PrediosCultivo.ComboBoxExplot.Text.EndsWith(" E"))
+                       F.PrediosCultivo.TextBoxArea.Text = "2"
+                       Assert.Equal("Registro Guardado...", Mensajes(Sub() F.PrediosCultivo.MenuItem1.PerformClick()))
+                       F.PrediosCultivo.MenuItem2.PerformClick()
+                       lista = F.BasePS.DataGrid1.DataSource
+                       Assert.Equal(2, lista.Rows.Count)
+                       Assert.Equal("2", lista.Rows(1)(2).ToString)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RechazaUnRegistroSinCultivoNiArea()
+        EnPrograma(Sub()
+                       AbrirCultivos()
+                       Pulsar(F.BasePS, "Button1")
+                       Assert.Equal("* Seleccione un Cultivo Principal." & vbNewLine & "* Escriba el Área." & vbNewLine,
+                                    Mensajes(Sub() F.PrediosCultivo.MenuItem1.PerformClick()))
+                       Assert.Equal("s", F.PrediosCultivo.LabelGrabar.Text)
+                   End Sub)
+    End Sub
+
+End Class
