@@ -54,6 +54,38 @@ Module Ui
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(forma.Controls(boton), {EventArgs.Empty})
     End Sub
 
+    ' Login with module 0 ("Predios Seleccionados": Predios' module button is Cultivos) or 1
+    ' ("Notificaciones") → Productores → Predios of producer 1000000001, plot row fila chosen:
+    ' 0 is 1500000001 (server plot with a crop, its inspections, a notification and its
+    ' verification), 1 is 1500000002 (with animals), 2 is 9000000001 (made on the handheld).
+    Sub AbrirPredios(ByVal modulo As Integer, Optional ByVal fila As Integer = 0)
+        F.Login.ComboBoxModulo.SelectedIndex = modulo
+        F.Login.MenuItem1.PerformClick()
+        F.Productores.TextBoxCodigo.Text = "1000000001"
+        Pulsar(F.Productores, "Button1")
+        F.Productores.MenuItem1.PerformClick()
+        F.Predios.DataGrid1.CurrentRowIndex = fila
+    End Sub
+
+    ' Rows of a grid's table, each row's cells joined by "|".
+    Function Filas(ByVal grid As DataGrid) As String()
+        Return CType(grid.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) String.Join("|", r.ItemArray)).ToArray
+    End Function
+
+    ' A combo item's text with its runs of spaces made one, e.g. "Kent 001".
+    Function Item(ByVal texto As Object) As String
+        Return Text.RegularExpressions.Regex.Replace(CStr(texto), " +", " ")
+    End Function
+
+    ' Reads sv_pda.sdf through the program's SqlCe classes.
+    Function Tabla(ByVal sql As String) As DataTable
+        Dim da As New System.Data.SqlServerCe.SqlCeDataAdapter
+        da.SelectCommand = New System.Data.SqlServerCe.SqlCeCommand With {.CommandText = sql, .Connection = New System.Data.SqlServerCe.SqlCeConnection With {.ConnectionString = F.Login.coneccion1}}
+        Dim ds As New DataSet
+        da.Fill(ds)
+        Return ds.Tables(0)
+    End Function
+
     ' Runs accion, answering each message box it shows with respuesta; returns their texts, joined
     ' by "|".
     Function Mensajes(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK) As String
