@@ -1,21 +1,6 @@
-Imports System.Data.SqlServerCe
 Imports System.Linq
 
 Public Class EditarPredioTests
-
-    ' Stands in for Productores.IrPredios (empty on this branch; to be replaced by it when merged):
-    ' lists producer 1000000001's plots in Predios and shows it.
-    Private Sub IrPredios()
-        Dim ds As New DataSet
-        Dim da As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {
-            .Connection = New SqlCeConnection With {.ConnectionString = F.Login.coneccion1},
-            .CommandText = "SELECT CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE FROM PREDIOS_PADRON WHERE CODI_PROD_PRO='1000000001'"}}
-        da.Fill(ds)
-        F.Predios.TextBoxCodPro.Text = "1000000001"
-        F.Predios.TextBoxNomPro.Text = "Quispe Mamani Juan"
-        F.Predios.Show()
-        F.Predios.DataGrid1.DataSource = ds.Tables(0)
-    End Sub
 
     ' Selects the plot's row in Predios and taps Editar.
     Private Sub Editar(ByVal codigo As String)
@@ -27,9 +12,7 @@ Public Class EditarPredioTests
     <Fact>
     Public Sub GrabaUnPredioNuevoYLoMuestraAlEditarlo()
         EnPrograma(Sub()
-                       F.Login.TextBoxContraseña.Text = "x"
-                       F.Login.MenuItem1.PerformClick()
-                       IrPredios()
+                       AbrirPredios(0)
                        Pulsar(F.Predios, "Button1")
                        Dim E = F.EditarPredio
                        Assert.Equal("9000000002", E.TextBoxCodPre.Text)
@@ -43,7 +26,6 @@ Public Class EditarPredioTests
                        E.ComboBoxDistrito.SelectedItem = "Aucallama"
                        Assert.Equal("Registro Guardado...", Mensajes(Sub() E.MenuItem1.PerformClick()))
                        E.MenuItem2.PerformClick()
-                       IrPredios()
                        Editar("9000000002")
                        Assert.Equal("Editar Predio.", E.Text)
                        Assert.Equal({"Huerta Sur", "1.25", "-11.5", "-77.2", "95", "Rojas", "Flores", "Ana", "Jr. Lima 1", "Chancay", "Lima", "Huaral", "Aucallama"},
@@ -56,7 +38,6 @@ Public Class EditarPredioTests
                        E.TextBoxNombrePredio.Text = "Huerta Norte"
                        Assert.Equal("Registro Guardado...", Mensajes(Sub() E.MenuItem1.PerformClick()))
                        E.MenuItem2.PerformClick()
-                       IrPredios()
                        Editar("9000000002")
                        Assert.Equal({"Huerta Norte", "Lima", "Huaral", "Aucallama"},
                                     {E.TextBoxNombrePredio.Text, E.ComboBoxDepartamento.Text, E.ComboBoxProvincia.Text, E.ComboBoxDistrito.Text})
@@ -66,11 +47,11 @@ Public Class EditarPredioTests
     <Fact>
     Public Sub RehusaUnPredioSinNombreNiArea()
         EnPrograma(Sub()
-                       IrPredios()
+                       AbrirPredios(0)
                        Pulsar(F.Predios, "Button1")
                        Assert.Equal("* Escriba el Nombre del Predio." & vbCrLf & "* Escriba el Área del Predio." & vbCrLf,
                                     Mensajes(Sub() F.EditarPredio.MenuItem1.PerformClick()))
-                       IrPredios()
+                       F.EditarPredio.MenuItem2.PerformClick()
                        Assert.Equal(3, CType(F.Predios.DataGrid1.DataSource, DataTable).Rows.Count)
                    End Sub)
     End Sub

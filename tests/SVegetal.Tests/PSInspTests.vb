@@ -1,20 +1,10 @@
-Imports System.Data.SqlServerCe
 Imports System.Linq
 
 Public Class PSInspTests
 
-    ' Stands in for Productores.IrPredios (its own job); reaches BasePSI for plot 1500000001 and its crop.
+    ' Reaches BasePSI for plot 1500000001 and its crop.
     Private Sub IrInspecciones()
-        Dim da As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {.Connection = New SqlCeConnection With {.ConnectionString = F.Login.coneccion1},
-            .CommandText = "SELECT CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE FROM PREDIOS_PADRON WHERE CODI_PROD_PRO='1000000001'"}}
-        Dim ds As New DataSet
-        da.Fill(ds)
-        F.Predios.TextBoxCodPro.Text = "1000000001"
-        F.Predios.TextBoxNomPro.Text = "Quispe Mamani Juan"
-        F.Predios.DataGrid1.DataSource = ds.Tables(0)
-        F.Predios.Show()
-        F.Predios.DataGrid1.CurrentRowIndex = 0
-        F.Predios.ButtonModulo.Text = "Cultivos"
+        AbrirPredios(0)
         Pulsar(F.Predios, "ButtonModulo")
         F.BasePS.DataGrid1.CurrentRowIndex = 0
         Pulsar(F.BasePS, "ButtonInspeccion")

@@ -1,24 +1,9 @@
-Imports System.Data.SqlServerCe
 
 Public Class PrediosCultivoTests
 
-    ' Logs in for "Predios Seleccionados" and opens BasePS for plot 1500000001 of producer
-    ' 1000000001. The Predios part stands in for Productores.IrPredios (to use it once merged).
+    ' Opens BasePS for plot 1500000001 of producer 1000000001.
     Private Sub AbrirCultivos()
-        F.Login.TextBoxContraseña.Text = "demo"
-        F.Login.MenuItem1.PerformClick()
-        Dim da As New SqlCeDataAdapter With {.SelectCommand = New SqlCeCommand With {.Connection = New SqlCeConnection With {.ConnectionString = F.Login.coneccion1}}}
-        da.SelectCommand.CommandText = "SELECT CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE FROM PREDIOS_PADRON WHERE CODI_PROD_PRO=@prod ORDER BY CODI_PRED_PRE"
-        da.SelectCommand.Parameters.AddWithValue("@prod", "1000000001")
-        Dim ds As New DataSet
-        da.Fill(ds)
-        F.Predios.TextBoxCodPro.Text = "1000000001"
-        F.Predios.TextBoxNomPro.Text = "Quispe Mamani Juan"
-        F.Predios.DataGrid1.DataSource = ds.Tables(0)
-        F.Productores.Hide()
-        F.Predios.Show()
-        F.Predios.DataGrid1.CurrentRowIndex = 0
-        Assert.Equal("1500000001", F.Predios.DataGrid1(0, 0))
+        AbrirPredios(0)
         Pulsar(F.Predios, "ButtonModulo")
         Assert.True(F.BasePS.Visible)
     End Sub

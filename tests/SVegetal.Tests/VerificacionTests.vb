@@ -1,24 +1,9 @@
-Imports System.Data.SqlServerCe
 
 Public Class VerificacionTests
 
-    ' Ingresar with "Notificaciones", plot 1500000001 of producer 1000000001 in Predios (what
-    ' Productores.IrPredios will do), its notification 1 in BaseNOT, then Verificación.
+    ' Plot 1500000001 in Predios, its notification 1 in BaseNOT, then Verificación.
     Private Sub HastaVerificaciones()
-        F.Login.ComboBoxModulo.Text = "Notificaciones"
-        F.Login.TextBoxContraseña.Text = "x"
-        F.Login.MenuItem1.PerformClick()
-        Dim ds As New DataSet
-        Dim da As New SqlCeDataAdapter
-        da.SelectCommand = New SqlCeCommand With {.Connection = New SqlCeConnection With {.ConnectionString = F.Login.coneccion1},
-            .CommandText = "SELECT CODI_PRED_PRE, NOMB_PRED_PRE, AREA_PRED_PRE FROM PREDIOS_PADRON WHERE CODI_PROD_PRO='1000000001' ORDER BY CODI_PRED_PRE"}
-        da.Fill(ds)
-        F.Predios.TextBoxCodPro.Text = "1000000001"
-        F.Predios.TextBoxNomPro.Text = "Quispe Mamani Juan"
-        F.Predios.Show()
-        F.Productores.Hide()
-        F.Predios.DataGrid1.DataSource = ds.Tables(0)
-        F.Predios.DataGrid1.CurrentRowIndex = 0
+        AbrirPredios(1)
         Pulsar(F.Predios, "ButtonModulo")
         F.BaseNOT.DataGrid1.CurrentRowIndex = 0
         Pulsar(F.BaseNOT, "Button4")
