@@ -53,7 +53,7 @@ Partial Class BasePSIP
         Me.TextBoxPro.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxPro.Location = New System.Drawing.Point(86, 3)
         Me.TextBoxPro.Name = "TextBoxPro"
-        Me.TextBoxPro.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxPro.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxPro.TabIndex = 0
         Me.TextBoxPro.ReadOnly = True
         '
@@ -71,7 +71,7 @@ Partial Class BasePSIP
         Me.TextBoxPre.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxPre.Location = New System.Drawing.Point(86, 23)
         Me.TextBoxPre.Name = "TextBoxPre"
-        Me.TextBoxPre.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxPre.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxPre.TabIndex = 1
         Me.TextBoxPre.ReadOnly = True
         '
@@ -89,7 +89,7 @@ Partial Class BasePSIP
         Me.TextBoxCul.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCul.Location = New System.Drawing.Point(86, 43)
         Me.TextBoxCul.Name = "TextBoxCul"
-        Me.TextBoxCul.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCul.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCul.TabIndex = 2
         Me.TextBoxCul.ReadOnly = True
         '
@@ -99,7 +99,7 @@ Partial Class BasePSIP
         Me.DataGrid1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.DataGrid1.Location = New System.Drawing.Point(4, 63)
         Me.DataGrid1.Name = "DataGrid1"
-        Me.DataGrid1.Size = New System.Drawing.Size(232, 180)
+        Me.DataGrid1.Size = New System.Drawing.Size(226, 180)
         Me.DataGrid1.TabIndex = 3
         Me.DataGrid1.RowHeadersVisible = False
         '

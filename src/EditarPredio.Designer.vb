@@ -100,7 +100,7 @@ Partial Class EditarPredio
         Me.TextBoxCodigo.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodigo.Location = New System.Drawing.Point(86, 3)
         Me.TextBoxCodigo.Name = "TextBoxCodigo"
-        Me.TextBoxCodigo.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodigo.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodigo.TabIndex = 0
         Me.TextBoxCodigo.ReadOnly = True
         '
@@ -118,7 +118,7 @@ Partial Class EditarPredio
         Me.TextBoxProductor.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxProductor.Location = New System.Drawing.Point(86, 23)
         Me.TextBoxProductor.Name = "TextBoxProductor"
-        Me.TextBoxProductor.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxProductor.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxProductor.TabIndex = 1
         Me.TextBoxProductor.ReadOnly = True
         '
@@ -136,7 +136,7 @@ Partial Class EditarPredio
         Me.TextBoxCodPre.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodPre.Location = New System.Drawing.Point(86, 43)
         Me.TextBoxCodPre.Name = "TextBoxCodPre"
-        Me.TextBoxCodPre.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodPre.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodPre.TabIndex = 2
         Me.TextBoxCodPre.ReadOnly = True
         '
@@ -153,7 +153,7 @@ Partial Class EditarPredio
         Me.TextBoxNombrePredio.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNombrePredio.Location = New System.Drawing.Point(86, 63)
         Me.TextBoxNombrePredio.Name = "TextBoxNombrePredio"
-        Me.TextBoxNombrePredio.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNombrePredio.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNombrePredio.TabIndex = 3
         '
         'Label5
@@ -169,7 +169,7 @@ Partial Class EditarPredio
         Me.CheckBoxNombre.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.CheckBoxNombre.Location = New System.Drawing.Point(86, 83)
         Me.CheckBoxNombre.Name = "CheckBoxNombre"
-        Me.CheckBoxNombre.Size = New System.Drawing.Size(150, 20)
+        Me.CheckBoxNombre.Size = New System.Drawing.Size(134, 20)
         Me.CheckBoxNombre.TabIndex = 4
         Me.CheckBoxNombre.Text = "Con nombre"
         '
@@ -186,7 +186,7 @@ Partial Class EditarPredio
         Me.TextBoxArea.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxArea.Location = New System.Drawing.Point(86, 105)
         Me.TextBoxArea.Name = "TextBoxArea"
-        Me.TextBoxArea.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxArea.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxArea.TabIndex = 5
         '
         'Label7
@@ -202,16 +202,16 @@ Partial Class EditarPredio
         Me.RadioButtonRural.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.RadioButtonRural.Location = New System.Drawing.Point(86, 125)
         Me.RadioButtonRural.Name = "RadioButtonRural"
-        Me.RadioButtonRural.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonRural.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonRural.TabIndex = 6
         Me.RadioButtonRural.Text = "Rural"
         '
         'RadioButtonUrbano
         '
         Me.RadioButtonUrbano.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.RadioButtonUrbano.Location = New System.Drawing.Point(161, 125)
+        Me.RadioButtonUrbano.Location = New System.Drawing.Point(154, 125)
         Me.RadioButtonUrbano.Name = "RadioButtonUrbano"
-        Me.RadioButtonUrbano.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonUrbano.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonUrbano.TabIndex = 7
         Me.RadioButtonUrbano.Text = "Urbano"
         '
@@ -232,7 +232,7 @@ Partial Class EditarPredio
         Me.ComboBoxCondicion.Items.Add("Usufructuario")
         Me.ComboBoxCondicion.Location = New System.Drawing.Point(86, 147)
         Me.ComboBoxCondicion.Name = "ComboBoxCondicion"
-        Me.ComboBoxCondicion.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCondicion.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCondicion.TabIndex = 8
         '
         'Label9
@@ -248,7 +248,7 @@ Partial Class EditarPredio
         Me.TextBoxAltitud.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxAltitud.Location = New System.Drawing.Point(86, 169)
         Me.TextBoxAltitud.Name = "TextBoxAltitud"
-        Me.TextBoxAltitud.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxAltitud.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxAltitud.TabIndex = 9
         '
         'Label10
@@ -264,7 +264,7 @@ Partial Class EditarPredio
         Me.TextBoxLatitud.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxLatitud.Location = New System.Drawing.Point(86, 189)
         Me.TextBoxLatitud.Name = "TextBoxLatitud"
-        Me.TextBoxLatitud.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxLatitud.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxLatitud.TabIndex = 10
         '
         'Label11
@@ -280,7 +280,7 @@ Partial Class EditarPredio
         Me.TextBoxLongitud.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxLongitud.Location = New System.Drawing.Point(86, 209)
         Me.TextBoxLongitud.Name = "TextBoxLongitud"
-        Me.TextBoxLongitud.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxLongitud.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxLongitud.TabIndex = 11
         '
         'Label12
@@ -297,7 +297,7 @@ Partial Class EditarPredio
         Me.TextBoxUdepartamento.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxUdepartamento.Location = New System.Drawing.Point(86, 229)
         Me.TextBoxUdepartamento.Name = "TextBoxUdepartamento"
-        Me.TextBoxUdepartamento.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxUdepartamento.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxUdepartamento.TabIndex = 12
         Me.TextBoxUdepartamento.ReadOnly = True
         '
@@ -315,7 +315,7 @@ Partial Class EditarPredio
         Me.TextBoxUprovincia.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxUprovincia.Location = New System.Drawing.Point(86, 249)
         Me.TextBoxUprovincia.Name = "TextBoxUprovincia"
-        Me.TextBoxUprovincia.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxUprovincia.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxUprovincia.TabIndex = 13
         Me.TextBoxUprovincia.ReadOnly = True
         '
@@ -333,7 +333,7 @@ Partial Class EditarPredio
         Me.TextBoxUdistrito.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxUdistrito.Location = New System.Drawing.Point(86, 269)
         Me.TextBoxUdistrito.Name = "TextBoxUdistrito"
-        Me.TextBoxUdistrito.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxUdistrito.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxUdistrito.TabIndex = 14
         Me.TextBoxUdistrito.ReadOnly = True
         '
@@ -350,16 +350,16 @@ Partial Class EditarPredio
         Me.RadioButtonPpersonales.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.RadioButtonPpersonales.Location = New System.Drawing.Point(86, 289)
         Me.RadioButtonPpersonales.Name = "RadioButtonPpersonales"
-        Me.RadioButtonPpersonales.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonPpersonales.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonPpersonales.TabIndex = 15
         Me.RadioButtonPpersonales.Text = "Natural"
         '
         'RadioButtonPjuridica
         '
         Me.RadioButtonPjuridica.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.RadioButtonPjuridica.Location = New System.Drawing.Point(161, 289)
+        Me.RadioButtonPjuridica.Location = New System.Drawing.Point(154, 289)
         Me.RadioButtonPjuridica.Name = "RadioButtonPjuridica"
-        Me.RadioButtonPjuridica.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonPjuridica.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonPjuridica.TabIndex = 16
         Me.RadioButtonPjuridica.Text = "Jurídica"
         '
@@ -376,7 +376,7 @@ Partial Class EditarPredio
         Me.TextBoxApaterno.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxApaterno.Location = New System.Drawing.Point(86, 311)
         Me.TextBoxApaterno.Name = "TextBoxApaterno"
-        Me.TextBoxApaterno.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxApaterno.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxApaterno.TabIndex = 17
         '
         'Label17
@@ -392,7 +392,7 @@ Partial Class EditarPredio
         Me.TextBoxAmaterno.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxAmaterno.Location = New System.Drawing.Point(86, 331)
         Me.TextBoxAmaterno.Name = "TextBoxAmaterno"
-        Me.TextBoxAmaterno.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxAmaterno.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxAmaterno.TabIndex = 18
         '
         'Label18
@@ -408,7 +408,7 @@ Partial Class EditarPredio
         Me.TextBoxNombres.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNombres.Location = New System.Drawing.Point(86, 351)
         Me.TextBoxNombres.Name = "TextBoxNombres"
-        Me.TextBoxNombres.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNombres.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNombres.TabIndex = 19
         '
         'Label19
@@ -424,7 +424,7 @@ Partial Class EditarPredio
         Me.TextBoxDireccion.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxDireccion.Location = New System.Drawing.Point(86, 371)
         Me.TextBoxDireccion.Name = "TextBoxDireccion"
-        Me.TextBoxDireccion.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxDireccion.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxDireccion.TabIndex = 20
         '
         'Label20
@@ -440,7 +440,7 @@ Partial Class EditarPredio
         Me.ComboBoxDepartamento.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDepartamento.Location = New System.Drawing.Point(86, 391)
         Me.ComboBoxDepartamento.Name = "ComboBoxDepartamento"
-        Me.ComboBoxDepartamento.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxDepartamento.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxDepartamento.TabIndex = 21
         '
         'Label21
@@ -456,7 +456,7 @@ Partial Class EditarPredio
         Me.ComboBoxProvincia.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxProvincia.Location = New System.Drawing.Point(86, 413)
         Me.ComboBoxProvincia.Name = "ComboBoxProvincia"
-        Me.ComboBoxProvincia.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxProvincia.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxProvincia.TabIndex = 22
         '
         'Label22
@@ -472,7 +472,7 @@ Partial Class EditarPredio
         Me.ComboBoxDistrito.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxDistrito.Location = New System.Drawing.Point(86, 435)
         Me.ComboBoxDistrito.Name = "ComboBoxDistrito"
-        Me.ComboBoxDistrito.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxDistrito.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxDistrito.TabIndex = 23
         '
         'Label23
@@ -488,7 +488,7 @@ Partial Class EditarPredio
         Me.ComboBoxCCPP.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCCPP.Location = New System.Drawing.Point(86, 457)
         Me.ComboBoxCCPP.Name = "ComboBoxCCPP"
-        Me.ComboBoxCCPP.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCCPP.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCCPP.TabIndex = 24
         '
         'EditarPredio

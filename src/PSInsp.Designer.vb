@@ -77,7 +77,7 @@ Partial Class PSInsp
         Me.TextBoxProd.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxProd.Location = New System.Drawing.Point(86, 3)
         Me.TextBoxProd.Name = "TextBoxProd"
-        Me.TextBoxProd.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxProd.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxProd.TabIndex = 0
         Me.TextBoxProd.ReadOnly = True
         '
@@ -95,7 +95,7 @@ Partial Class PSInsp
         Me.TextBoxPredio.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxPredio.Location = New System.Drawing.Point(86, 23)
         Me.TextBoxPredio.Name = "TextBoxPredio"
-        Me.TextBoxPredio.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxPredio.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxPredio.TabIndex = 1
         Me.TextBoxPredio.ReadOnly = True
         '
@@ -113,7 +113,7 @@ Partial Class PSInsp
         Me.TextBoxCultivo.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCultivo.Location = New System.Drawing.Point(86, 43)
         Me.TextBoxCultivo.Name = "TextBoxCultivo"
-        Me.TextBoxCultivo.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCultivo.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCultivo.TabIndex = 2
         Me.TextBoxCultivo.ReadOnly = True
         '
@@ -128,9 +128,10 @@ Partial Class PSInsp
         'DateTimePicker2
         '
         Me.DateTimePicker2.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
+        Me.DateTimePicker2.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DateTimePicker2.Location = New System.Drawing.Point(86, 63)
         Me.DateTimePicker2.Name = "DateTimePicker2"
-        Me.DateTimePicker2.Size = New System.Drawing.Size(150, 22)
+        Me.DateTimePicker2.Size = New System.Drawing.Size(134, 22)
         Me.DateTimePicker2.TabIndex = 3
         '
         'Label5
@@ -146,7 +147,7 @@ Partial Class PSInsp
         Me.TextBoxCodRes.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodRes.Location = New System.Drawing.Point(86, 87)
         Me.TextBoxCodRes.Name = "TextBoxCodRes"
-        Me.TextBoxCodRes.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodRes.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodRes.TabIndex = 4
         '
         'Label6
@@ -162,7 +163,7 @@ Partial Class PSInsp
         Me.TextBoxNomRes.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNomRes.Location = New System.Drawing.Point(86, 107)
         Me.TextBoxNomRes.Name = "TextBoxNomRes"
-        Me.TextBoxNomRes.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNomRes.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNomRes.TabIndex = 5
         '
         'Label7
@@ -178,7 +179,7 @@ Partial Class PSInsp
         Me.ComboBoxFenologia.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxFenologia.Location = New System.Drawing.Point(86, 127)
         Me.ComboBoxFenologia.Name = "ComboBoxFenologia"
-        Me.ComboBoxFenologia.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxFenologia.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxFenologia.TabIndex = 6
         '
         'Label8
@@ -197,7 +198,7 @@ Partial Class PSInsp
         Me.ComboBoxTemp.Items.Add("Cálido")
         Me.ComboBoxTemp.Location = New System.Drawing.Point(86, 149)
         Me.ComboBoxTemp.Name = "ComboBoxTemp"
-        Me.ComboBoxTemp.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxTemp.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxTemp.TabIndex = 7
         '
         'Label9
@@ -216,7 +217,7 @@ Partial Class PSInsp
         Me.ComboBoxHumedad.Items.Add("Alta")
         Me.ComboBoxHumedad.Location = New System.Drawing.Point(86, 171)
         Me.ComboBoxHumedad.Name = "ComboBoxHumedad"
-        Me.ComboBoxHumedad.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxHumedad.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxHumedad.TabIndex = 8
         '
         'Label10
@@ -232,7 +233,7 @@ Partial Class PSInsp
         Me.TextBoxClima.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxClima.Location = New System.Drawing.Point(86, 193)
         Me.TextBoxClima.Name = "TextBoxClima"
-        Me.TextBoxClima.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxClima.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxClima.TabIndex = 9
         '
         'Label11
@@ -251,7 +252,7 @@ Partial Class PSInsp
         Me.ComboBoxSuelo.Items.Add("Encharcado")
         Me.ComboBoxSuelo.Location = New System.Drawing.Point(86, 213)
         Me.ComboBoxSuelo.Name = "ComboBoxSuelo"
-        Me.ComboBoxSuelo.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxSuelo.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxSuelo.TabIndex = 10
         '
         'Label12
@@ -267,7 +268,7 @@ Partial Class PSInsp
         Me.TextBoxObs.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxObs.Location = New System.Drawing.Point(86, 235)
         Me.TextBoxObs.Name = "TextBoxObs"
-        Me.TextBoxObs.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxObs.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxObs.TabIndex = 11
         '
         'LabelGrabar

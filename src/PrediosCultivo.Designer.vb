@@ -98,7 +98,7 @@ Partial Class PrediosCultivo
         Me.Button1.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button1.Location = New System.Drawing.Point(86, 3)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(150, 20)
+        Me.Button1.Size = New System.Drawing.Size(134, 20)
         Me.Button1.TabIndex = 0
         Me.Button1.Text = "Cultivo Principal"
         '
@@ -116,7 +116,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCodCul.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodCul.Location = New System.Drawing.Point(86, 27)
         Me.TextBoxCodCul.Name = "TextBoxCodCul"
-        Me.TextBoxCodCul.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodCul.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodCul.TabIndex = 1
         Me.TextBoxCodCul.ReadOnly = True
         '
@@ -134,7 +134,7 @@ Partial Class PrediosCultivo
         Me.TextBoxNomCul.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNomCul.Location = New System.Drawing.Point(86, 47)
         Me.TextBoxNomCul.Name = "TextBoxNomCul"
-        Me.TextBoxNomCul.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNomCul.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNomCul.TabIndex = 2
         Me.TextBoxNomCul.ReadOnly = True
         '
@@ -152,7 +152,7 @@ Partial Class PrediosCultivo
         Me.TextBoxFenCul.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxFenCul.Location = New System.Drawing.Point(86, 67)
         Me.TextBoxFenCul.Name = "TextBoxFenCul"
-        Me.TextBoxFenCul.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxFenCul.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxFenCul.TabIndex = 3
         Me.TextBoxFenCul.ReadOnly = True
         '
@@ -169,7 +169,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxCultivar.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCultivar.Location = New System.Drawing.Point(86, 87)
         Me.ComboBoxCultivar.Name = "ComboBoxCultivar"
-        Me.ComboBoxCultivar.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCultivar.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCultivar.TabIndex = 4
         '
         'Label5
@@ -185,7 +185,7 @@ Partial Class PrediosCultivo
         Me.TextBoxArea.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxArea.Location = New System.Drawing.Point(86, 109)
         Me.TextBoxArea.Name = "TextBoxArea"
-        Me.TextBoxArea.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxArea.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxArea.TabIndex = 5
         '
         'Label6
@@ -204,7 +204,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxNivel.Items.Add("A Alto")
         Me.ComboBoxNivel.Location = New System.Drawing.Point(86, 129)
         Me.ComboBoxNivel.Name = "ComboBoxNivel"
-        Me.ComboBoxNivel.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxNivel.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxNivel.TabIndex = 6
         '
         'Label7
@@ -225,7 +225,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxExplot.Items.Add("Otro                                                        O")
         Me.ComboBoxExplot.Location = New System.Drawing.Point(86, 151)
         Me.ComboBoxExplot.Name = "ComboBoxExplot"
-        Me.ComboBoxExplot.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxExplot.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxExplot.TabIndex = 7
         '
         'Label8
@@ -241,7 +241,7 @@ Partial Class PrediosCultivo
         Me.TextBoxObs.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxObs.Location = New System.Drawing.Point(86, 173)
         Me.TextBoxObs.Name = "TextBoxObs"
-        Me.TextBoxObs.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxObs.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxObs.TabIndex = 8
         '
         'Button2
@@ -249,7 +249,7 @@ Partial Class PrediosCultivo
         Me.Button2.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button2.Location = New System.Drawing.Point(86, 193)
         Me.Button2.Name = "Button2"
-        Me.Button2.Size = New System.Drawing.Size(150, 20)
+        Me.Button2.Size = New System.Drawing.Size(134, 20)
         Me.Button2.TabIndex = 9
         Me.Button2.Text = "Cultivo Anterior"
         '
@@ -267,7 +267,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCodCulAnt.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodCulAnt.Location = New System.Drawing.Point(86, 217)
         Me.TextBoxCodCulAnt.Name = "TextBoxCodCulAnt"
-        Me.TextBoxCodCulAnt.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodCulAnt.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodCulAnt.TabIndex = 10
         Me.TextBoxCodCulAnt.ReadOnly = True
         '
@@ -285,7 +285,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCulAnt.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCulAnt.Location = New System.Drawing.Point(86, 237)
         Me.TextBoxCulAnt.Name = "TextBoxCulAnt"
-        Me.TextBoxCulAnt.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCulAnt.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCulAnt.TabIndex = 11
         Me.TextBoxCulAnt.ReadOnly = True
         '
@@ -303,7 +303,7 @@ Partial Class PrediosCultivo
         Me.TextBoxFenCulAnt.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxFenCulAnt.Location = New System.Drawing.Point(86, 257)
         Me.TextBoxFenCulAnt.Name = "TextBoxFenCulAnt"
-        Me.TextBoxFenCulAnt.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxFenCulAnt.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxFenCulAnt.TabIndex = 12
         Me.TextBoxFenCulAnt.ReadOnly = True
         '
@@ -320,7 +320,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxCultivarAnte.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCultivarAnte.Location = New System.Drawing.Point(86, 277)
         Me.ComboBoxCultivarAnte.Name = "ComboBoxCultivarAnte"
-        Me.ComboBoxCultivarAnte.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCultivarAnte.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCultivarAnte.TabIndex = 13
         '
         'Label13
@@ -337,7 +337,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCAaño.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCAaño.Location = New System.Drawing.Point(86, 299)
         Me.TextBoxCAaño.Name = "TextBoxCAaño"
-        Me.TextBoxCAaño.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCAaño.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCAaño.TabIndex = 14
         Me.TextBoxCAaño.ReadOnly = True
         '
@@ -355,7 +355,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCAperiodo.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCAperiodo.Location = New System.Drawing.Point(86, 319)
         Me.TextBoxCAperiodo.Name = "TextBoxCAperiodo"
-        Me.TextBoxCAperiodo.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCAperiodo.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCAperiodo.TabIndex = 15
         Me.TextBoxCAperiodo.ReadOnly = True
         '
@@ -373,7 +373,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCAobs.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCAobs.Location = New System.Drawing.Point(86, 339)
         Me.TextBoxCAobs.Name = "TextBoxCAobs"
-        Me.TextBoxCAobs.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCAobs.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCAobs.TabIndex = 16
         Me.TextBoxCAobs.ReadOnly = True
         '
@@ -382,7 +382,7 @@ Partial Class PrediosCultivo
         Me.Button3.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button3.Location = New System.Drawing.Point(86, 359)
         Me.Button3.Name = "Button3"
-        Me.Button3.Size = New System.Drawing.Size(150, 20)
+        Me.Button3.Size = New System.Drawing.Size(134, 20)
         Me.Button3.TabIndex = 17
         Me.Button3.Text = "Cultivo Circundante 1"
         '
@@ -400,7 +400,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCodCulCir1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodCulCir1.Location = New System.Drawing.Point(86, 383)
         Me.TextBoxCodCulCir1.Name = "TextBoxCodCulCir1"
-        Me.TextBoxCodCulCir1.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodCulCir1.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodCulCir1.TabIndex = 18
         Me.TextBoxCodCulCir1.ReadOnly = True
         '
@@ -418,7 +418,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCulCir1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCulCir1.Location = New System.Drawing.Point(86, 403)
         Me.TextBoxCulCir1.Name = "TextBoxCulCir1"
-        Me.TextBoxCulCir1.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCulCir1.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCulCir1.TabIndex = 19
         Me.TextBoxCulCir1.ReadOnly = True
         '
@@ -436,7 +436,7 @@ Partial Class PrediosCultivo
         Me.TextBoxFenCulCir1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxFenCulCir1.Location = New System.Drawing.Point(86, 423)
         Me.TextBoxFenCulCir1.Name = "TextBoxFenCulCir1"
-        Me.TextBoxFenCulCir1.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxFenCulCir1.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxFenCulCir1.TabIndex = 20
         Me.TextBoxFenCulCir1.ReadOnly = True
         '
@@ -453,7 +453,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxCultivarCir1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCultivarCir1.Location = New System.Drawing.Point(86, 443)
         Me.ComboBoxCultivarCir1.Name = "ComboBoxCultivarCir1"
-        Me.ComboBoxCultivarCir1.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCultivarCir1.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCultivarCir1.TabIndex = 21
         '
         'Label20
@@ -469,7 +469,7 @@ Partial Class PrediosCultivo
         Me.TextBoxArea1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxArea1.Location = New System.Drawing.Point(86, 465)
         Me.TextBoxArea1.Name = "TextBoxArea1"
-        Me.TextBoxArea1.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxArea1.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxArea1.TabIndex = 22
         '
         'Button4
@@ -477,7 +477,7 @@ Partial Class PrediosCultivo
         Me.Button4.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button4.Location = New System.Drawing.Point(86, 485)
         Me.Button4.Name = "Button4"
-        Me.Button4.Size = New System.Drawing.Size(150, 20)
+        Me.Button4.Size = New System.Drawing.Size(134, 20)
         Me.Button4.TabIndex = 23
         Me.Button4.Text = "Cultivo Circundante 2"
         '
@@ -495,7 +495,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCodCulCir2.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodCulCir2.Location = New System.Drawing.Point(86, 509)
         Me.TextBoxCodCulCir2.Name = "TextBoxCodCulCir2"
-        Me.TextBoxCodCulCir2.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodCulCir2.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodCulCir2.TabIndex = 24
         Me.TextBoxCodCulCir2.ReadOnly = True
         '
@@ -513,7 +513,7 @@ Partial Class PrediosCultivo
         Me.TextBoxCulCir2.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCulCir2.Location = New System.Drawing.Point(86, 529)
         Me.TextBoxCulCir2.Name = "TextBoxCulCir2"
-        Me.TextBoxCulCir2.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCulCir2.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCulCir2.TabIndex = 25
         Me.TextBoxCulCir2.ReadOnly = True
         '
@@ -531,7 +531,7 @@ Partial Class PrediosCultivo
         Me.TextBoxFenCulCir2.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxFenCulCir2.Location = New System.Drawing.Point(86, 549)
         Me.TextBoxFenCulCir2.Name = "TextBoxFenCulCir2"
-        Me.TextBoxFenCulCir2.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxFenCulCir2.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxFenCulCir2.TabIndex = 26
         Me.TextBoxFenCulCir2.ReadOnly = True
         '
@@ -548,7 +548,7 @@ Partial Class PrediosCultivo
         Me.ComboBoxCultivarCir2.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxCultivarCir2.Location = New System.Drawing.Point(86, 569)
         Me.ComboBoxCultivarCir2.Name = "ComboBoxCultivarCir2"
-        Me.ComboBoxCultivarCir2.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxCultivarCir2.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxCultivarCir2.TabIndex = 27
         '
         'Label25
@@ -564,7 +564,7 @@ Partial Class PrediosCultivo
         Me.TextBoxArea2.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxArea2.Location = New System.Drawing.Point(86, 591)
         Me.TextBoxArea2.Name = "TextBoxArea2"
-        Me.TextBoxArea2.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxArea2.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxArea2.TabIndex = 28
         '
         'LabelGrabar

@@ -63,7 +63,7 @@ Partial Class Productores
         Me.TextBoxCodigo.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodigo.Location = New System.Drawing.Point(86, 3)
         Me.TextBoxCodigo.Name = "TextBoxCodigo"
-        Me.TextBoxCodigo.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodigo.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodigo.TabIndex = 0
         '
         'Label2
@@ -79,7 +79,7 @@ Partial Class Productores
         Me.TextBoxDni.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxDni.Location = New System.Drawing.Point(86, 23)
         Me.TextBoxDni.Name = "TextBoxDni"
-        Me.TextBoxDni.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxDni.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxDni.TabIndex = 1
         '
         'Label3
@@ -95,7 +95,7 @@ Partial Class Productores
         Me.TextBoxRuc.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxRuc.Location = New System.Drawing.Point(86, 43)
         Me.TextBoxRuc.Name = "TextBoxRuc"
-        Me.TextBoxRuc.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxRuc.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxRuc.TabIndex = 2
         '
         'Label4
@@ -111,7 +111,7 @@ Partial Class Productores
         Me.TextBoxApellido.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxApellido.Location = New System.Drawing.Point(86, 63)
         Me.TextBoxApellido.Name = "TextBoxApellido"
-        Me.TextBoxApellido.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxApellido.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxApellido.TabIndex = 3
         '
         'Label5
@@ -127,7 +127,7 @@ Partial Class Productores
         Me.TextBoxNombre.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNombre.Location = New System.Drawing.Point(86, 83)
         Me.TextBoxNombre.Name = "TextBoxNombre"
-        Me.TextBoxNombre.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNombre.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNombre.TabIndex = 4
         '
         'Button1
@@ -135,7 +135,7 @@ Partial Class Productores
         Me.Button1.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button1.Location = New System.Drawing.Point(86, 103)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(150, 20)
+        Me.Button1.Size = New System.Drawing.Size(134, 20)
         Me.Button1.TabIndex = 5
         Me.Button1.Text = "Buscar"
         '
@@ -145,7 +145,7 @@ Partial Class Productores
         Me.DataGrid1.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.DataGrid1.Location = New System.Drawing.Point(4, 127)
         Me.DataGrid1.Name = "DataGrid1"
-        Me.DataGrid1.Size = New System.Drawing.Size(232, 120)
+        Me.DataGrid1.Size = New System.Drawing.Size(226, 120)
         Me.DataGrid1.TabIndex = 6
         Me.DataGrid1.RowHeadersVisible = False
         '

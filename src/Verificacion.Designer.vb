@@ -113,7 +113,7 @@ Partial Class Verificacion
         Me.TextBoxPre.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxPre.Location = New System.Drawing.Point(86, 3)
         Me.TextBoxPre.Name = "TextBoxPre"
-        Me.TextBoxPre.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxPre.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxPre.TabIndex = 0
         Me.TextBoxPre.ReadOnly = True
         '
@@ -131,7 +131,7 @@ Partial Class Verificacion
         Me.TextBoxNot.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxNot.Location = New System.Drawing.Point(86, 23)
         Me.TextBoxNot.Name = "TextBoxNot"
-        Me.TextBoxNot.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxNot.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxNot.TabIndex = 1
         Me.TextBoxNot.ReadOnly = True
         '
@@ -148,7 +148,7 @@ Partial Class Verificacion
         Me.TextBoxCodVeri.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodVeri.Location = New System.Drawing.Point(86, 43)
         Me.TextBoxCodVeri.Name = "TextBoxCodVeri"
-        Me.TextBoxCodVeri.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodVeri.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodVeri.TabIndex = 2
         '
         'Label4
@@ -164,7 +164,7 @@ Partial Class Verificacion
         Me.TextBoxVerificador.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxVerificador.Location = New System.Drawing.Point(86, 63)
         Me.TextBoxVerificador.Name = "TextBoxVerificador"
-        Me.TextBoxVerificador.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxVerificador.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxVerificador.TabIndex = 3
         '
         'Label5
@@ -178,9 +178,10 @@ Partial Class Verificacion
         'DateTimePickerVeri
         '
         Me.DateTimePickerVeri.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
+        Me.DateTimePickerVeri.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DateTimePickerVeri.Location = New System.Drawing.Point(86, 83)
         Me.DateTimePickerVeri.Name = "DateTimePickerVeri"
-        Me.DateTimePickerVeri.Size = New System.Drawing.Size(150, 22)
+        Me.DateTimePickerVeri.Size = New System.Drawing.Size(134, 22)
         Me.DateTimePickerVeri.TabIndex = 4
         '
         'Label6
@@ -196,7 +197,7 @@ Partial Class Verificacion
         Me.TextBoxDescrip.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxDescrip.Location = New System.Drawing.Point(86, 107)
         Me.TextBoxDescrip.Name = "TextBoxDescrip"
-        Me.TextBoxDescrip.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxDescrip.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxDescrip.TabIndex = 5
         '
         'Button1
@@ -204,7 +205,7 @@ Partial Class Verificacion
         Me.Button1.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
         Me.Button1.Location = New System.Drawing.Point(86, 127)
         Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(150, 20)
+        Me.Button1.Size = New System.Drawing.Size(134, 20)
         Me.Button1.TabIndex = 6
         Me.Button1.Text = "Cultivo..."
         '
@@ -222,7 +223,7 @@ Partial Class Verificacion
         Me.TextBoxCodCultAf.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodCultAf.Location = New System.Drawing.Point(86, 151)
         Me.TextBoxCodCultAf.Name = "TextBoxCodCultAf"
-        Me.TextBoxCodCultAf.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodCultAf.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodCultAf.TabIndex = 7
         Me.TextBoxCodCultAf.ReadOnly = True
         '
@@ -240,7 +241,7 @@ Partial Class Verificacion
         Me.TextBoxCultAfec.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCultAfec.Location = New System.Drawing.Point(86, 171)
         Me.TextBoxCultAfec.Name = "TextBoxCultAfec"
-        Me.TextBoxCultAfec.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCultAfec.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCultAfec.TabIndex = 8
         Me.TextBoxCultAfec.ReadOnly = True
         '
@@ -257,7 +258,7 @@ Partial Class Verificacion
         Me.ComboBoxVariedad.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxVariedad.Location = New System.Drawing.Point(86, 191)
         Me.ComboBoxVariedad.Name = "ComboBoxVariedad"
-        Me.ComboBoxVariedad.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxVariedad.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxVariedad.TabIndex = 9
         '
         'Label10
@@ -271,9 +272,10 @@ Partial Class Verificacion
         'DateTimePickerSiem
         '
         Me.DateTimePickerSiem.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
+        Me.DateTimePickerSiem.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DateTimePickerSiem.Location = New System.Drawing.Point(86, 213)
         Me.DateTimePickerSiem.Name = "DateTimePickerSiem"
-        Me.DateTimePickerSiem.Size = New System.Drawing.Size(150, 22)
+        Me.DateTimePickerSiem.Size = New System.Drawing.Size(134, 22)
         Me.DateTimePickerSiem.TabIndex = 10
         '
         'Label11
@@ -289,7 +291,7 @@ Partial Class Verificacion
         Me.ComboBoxFen.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.ComboBoxFen.Location = New System.Drawing.Point(86, 237)
         Me.ComboBoxFen.Name = "ComboBoxFen"
-        Me.ComboBoxFen.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxFen.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxFen.TabIndex = 11
         '
         'Label12
@@ -305,7 +307,7 @@ Partial Class Verificacion
         Me.TextBoxAreaT.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxAreaT.Location = New System.Drawing.Point(86, 259)
         Me.TextBoxAreaT.Name = "TextBoxAreaT"
-        Me.TextBoxAreaT.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxAreaT.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxAreaT.TabIndex = 12
         '
         'Label13
@@ -321,7 +323,7 @@ Partial Class Verificacion
         Me.TextBoxAfecA.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxAfecA.Location = New System.Drawing.Point(86, 279)
         Me.TextBoxAfecA.Name = "TextBoxAfecA"
-        Me.TextBoxAfecA.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxAfecA.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxAfecA.TabIndex = 13
         '
         'Label14
@@ -337,7 +339,7 @@ Partial Class Verificacion
         Me.TextBoxInf.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxInf.Location = New System.Drawing.Point(86, 299)
         Me.TextBoxInf.Name = "TextBoxInf"
-        Me.TextBoxInf.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxInf.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxInf.TabIndex = 14
         '
         'Label15
@@ -353,7 +355,7 @@ Partial Class Verificacion
         Me.TextBoxObser.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxObser.Location = New System.Drawing.Point(86, 319)
         Me.TextBoxObser.Name = "TextBoxObser"
-        Me.TextBoxObser.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxObser.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxObser.TabIndex = 15
         '
         'Label16
@@ -369,7 +371,7 @@ Partial Class Verificacion
         Me.TextBoxCodPla.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCodPla.Location = New System.Drawing.Point(86, 339)
         Me.TextBoxCodPla.Name = "TextBoxCodPla"
-        Me.TextBoxCodPla.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCodPla.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCodPla.TabIndex = 16
         '
         'Label17
@@ -385,7 +387,7 @@ Partial Class Verificacion
         Me.TextBoxPlaga.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxPlaga.Location = New System.Drawing.Point(86, 359)
         Me.TextBoxPlaga.Name = "TextBoxPlaga"
-        Me.TextBoxPlaga.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxPlaga.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxPlaga.TabIndex = 17
         '
         'Label18
@@ -406,7 +408,7 @@ Partial Class Verificacion
         Me.ComboBoxOrgano.Items.Add("Flor                                                        05")
         Me.ComboBoxOrgano.Location = New System.Drawing.Point(86, 379)
         Me.ComboBoxOrgano.Name = "ComboBoxOrgano"
-        Me.ComboBoxOrgano.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxOrgano.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxOrgano.TabIndex = 18
         '
         'Label19
@@ -422,7 +424,7 @@ Partial Class Verificacion
         Me.TextBoxMedioPlaga.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxMedioPlaga.Location = New System.Drawing.Point(86, 401)
         Me.TextBoxMedioPlaga.Name = "TextBoxMedioPlaga"
-        Me.TextBoxMedioPlaga.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxMedioPlaga.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxMedioPlaga.TabIndex = 19
         '
         'Label20
@@ -442,7 +444,7 @@ Partial Class Verificacion
         Me.ComboBoxMedida.Items.Add("Control etológico                                           04")
         Me.ComboBoxMedida.Location = New System.Drawing.Point(86, 421)
         Me.ComboBoxMedida.Name = "ComboBoxMedida"
-        Me.ComboBoxMedida.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxMedida.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxMedida.TabIndex = 20
         '
         'Label21
@@ -461,7 +463,7 @@ Partial Class Verificacion
         Me.ComboBoxTecnologia.Items.Add("Baja")
         Me.ComboBoxTecnologia.Location = New System.Drawing.Point(86, 443)
         Me.ComboBoxTecnologia.Name = "ComboBoxTecnologia"
-        Me.ComboBoxTecnologia.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxTecnologia.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxTecnologia.TabIndex = 21
         '
         'Label22
@@ -477,16 +479,16 @@ Partial Class Verificacion
         Me.RadioButtonVSAS.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
         Me.RadioButtonVSAS.Location = New System.Drawing.Point(86, 465)
         Me.RadioButtonVSAS.Name = "RadioButtonVSAS"
-        Me.RadioButtonVSAS.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonVSAS.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonVSAS.TabIndex = 22
         Me.RadioButtonVSAS.Text = "Sí"
         '
         'RadioButtonVSAN
         '
         Me.RadioButtonVSAN.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
-        Me.RadioButtonVSAN.Location = New System.Drawing.Point(161, 465)
+        Me.RadioButtonVSAN.Location = New System.Drawing.Point(154, 465)
         Me.RadioButtonVSAN.Name = "RadioButtonVSAN"
-        Me.RadioButtonVSAN.Size = New System.Drawing.Size(72, 20)
+        Me.RadioButtonVSAN.Size = New System.Drawing.Size(66, 20)
         Me.RadioButtonVSAN.TabIndex = 23
         Me.RadioButtonVSAN.Text = "No"
         '
@@ -503,7 +505,7 @@ Partial Class Verificacion
         Me.TextBoxVSAA.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxVSAA.Location = New System.Drawing.Point(86, 487)
         Me.TextBoxVSAA.Name = "TextBoxVSAA"
-        Me.TextBoxVSAA.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxVSAA.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxVSAA.TabIndex = 24
         '
         'Label24
@@ -521,7 +523,7 @@ Partial Class Verificacion
         Me.ComboBoxVSTipo.Items.Add("Puntual")
         Me.ComboBoxVSTipo.Location = New System.Drawing.Point(86, 507)
         Me.ComboBoxVSTipo.Name = "ComboBoxVSTipo"
-        Me.ComboBoxVSTipo.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxVSTipo.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxVSTipo.TabIndex = 25
         '
         'Label25
@@ -537,7 +539,7 @@ Partial Class Verificacion
         Me.TextBoxVSObs.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxVSObs.Location = New System.Drawing.Point(86, 529)
         Me.TextBoxVSObs.Name = "TextBoxVSObs"
-        Me.TextBoxVSObs.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxVSObs.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxVSObs.TabIndex = 26
         '
         'Label26
@@ -555,7 +557,7 @@ Partial Class Verificacion
         Me.ComboBoxDCMF.Items.Add("No")
         Me.ComboBoxDCMF.Location = New System.Drawing.Point(86, 549)
         Me.ComboBoxDCMF.Name = "ComboBoxDCMF"
-        Me.ComboBoxDCMF.Size = New System.Drawing.Size(150, 19)
+        Me.ComboBoxDCMF.Size = New System.Drawing.Size(134, 19)
         Me.ComboBoxDCMF.TabIndex = 27
         '
         'Label27
@@ -569,9 +571,10 @@ Partial Class Verificacion
         'DateTimePickerMF
         '
         Me.DateTimePickerMF.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Regular)
+        Me.DateTimePickerMF.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.DateTimePickerMF.Location = New System.Drawing.Point(86, 571)
         Me.DateTimePickerMF.Name = "DateTimePickerMF"
-        Me.DateTimePickerMF.Size = New System.Drawing.Size(150, 22)
+        Me.DateTimePickerMF.Size = New System.Drawing.Size(134, 22)
         Me.DateTimePickerMF.TabIndex = 28
         '
         'Label28
@@ -587,7 +590,7 @@ Partial Class Verificacion
         Me.TextBoxCDObs.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCDObs.Location = New System.Drawing.Point(86, 595)
         Me.TextBoxCDObs.Name = "TextBoxCDObs"
-        Me.TextBoxCDObs.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCDObs.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCDObs.TabIndex = 29
         '
         'Label29
@@ -603,7 +606,7 @@ Partial Class Verificacion
         Me.TextBoxCDcultCir.Font = New System.Drawing.Font("Tahoma", 7.0!, System.Drawing.FontStyle.Regular)
         Me.TextBoxCDcultCir.Location = New System.Drawing.Point(86, 615)
         Me.TextBoxCDcultCir.Name = "TextBoxCDcultCir"
-        Me.TextBoxCDcultCir.Size = New System.Drawing.Size(150, 18)
+        Me.TextBoxCDcultCir.Size = New System.Drawing.Size(134, 18)
         Me.TextBoxCDcultCir.TabIndex = 30
         '
         'LabelGrabar
