@@ -19,22 +19,20 @@ Public Class PSInsp
                     Dim NUM_SECU As Integer
                     Dim ad1 As New SqlCeDataAdapter
                     Dim cn1 As New SqlCeConnection
-                    Dim cm1 As New SqlCeCommand
                     Dim ds1 As New DataSet
 
                     cn1.ConnectionString = Login.coneccion1
                     Dim command As SqlCeCommand = cn1.CreateCommand()
-                    ' Both statements share the parameters; @Param1 to @Param5 are the key.
+                    ' @Param1 to @Param5 are the key, shared by every statement below.
+                    command.Parameters.Add(New SqlCeParameter("@Param1", Login.ComboBoxSede.Text.Substring(0, 3)))
+                    command.Parameters.Add(New SqlCeParameter("@Param2", Predios.TextBoxCodPro.Text))
+                    command.Parameters.Add(New SqlCeParameter("@Param3", Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0)))
+                    command.Parameters.Add(New SqlCeParameter("@Param4", BasePS.DataGrid1.Item(BasePS.DataGrid1.CurrentRowIndex, 0)))
                     If Me.Text = "Registro Inspección N" Then
                         ' The next sequence is the highest for this sede, producer, plot and crop
                         ' record plus one; row 0 holds the highest.
-                        cm1.Connection = cn1
-                        cm1.CommandText = "SELECT CODI_SECU_SEC FROM PREDIO_PILOTO_SUPERVISION WHERE CODI_SEDE_SED=@Sede AND CODI_PROD_PRO=@Prod AND CODI_PRED_PRE=@Pred AND NUME_REGI_PRE=@Regi ORDER BY CODI_SECU_SEC DESC"
-                        cm1.Parameters.Add(New SqlCeParameter("@Sede", Login.ComboBoxSede.Text.Substring(0, 3)))
-                        cm1.Parameters.Add(New SqlCeParameter("@Prod", Predios.TextBoxCodPro.Text))
-                        cm1.Parameters.Add(New SqlCeParameter("@Pred", Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0)))
-                        cm1.Parameters.Add(New SqlCeParameter("@Regi", BasePS.DataGrid1.Item(BasePS.DataGrid1.CurrentRowIndex, 0)))
-                        ad1.SelectCommand = cm1
+                        command.CommandText = "SELECT CODI_SECU_SEC FROM PREDIO_PILOTO_SUPERVISION WHERE CODI_SEDE_SED=@Param1 AND CODI_PROD_PRO=@Param2 AND CODI_PRED_PRE=@Param3 AND NUME_REGI_PRE=@Param4 ORDER BY CODI_SECU_SEC DESC"
+                        ad1.SelectCommand = command
                         ad1.Fill(ds1)
                         If ds1.Tables(0).Rows.Count = 0 Then
                             NUM_SECU = 1
@@ -46,10 +44,6 @@ Public Class PSInsp
                         command.CommandText = "UPDATE PREDIO_PILOTO_SUPERVISION SET FECH_SUPE_SUP=@Param6, CODI_RESP_SUP=@Param7, NOMBRE_RESPONSABLE=@Param8, CODI_NIVE_UNO=@Param9, TEMP_SUPE_SUP=@Param10, HUME_SUPE_SUP=@Param11, CLIM_SUPE_SUP=@Param12, SUEL_SUPE_SUP=@Param13, OBSE_SUPE_SUP=@Param14 WHERE CODI_SEDE_SED=@Param1 AND CODI_PROD_PRO=@Param2 AND CODI_PRED_PRE=@Param3 AND NUME_REGI_PRE=@Param4 AND CODI_SECU_SEC=@Param5"
                         NUM_SECU = BasePSI.DataGrid1.Item(BasePSI.DataGrid1.CurrentRowIndex, 0)
                     End If
-                    command.Parameters.Add(New SqlCeParameter("@Param1", Login.ComboBoxSede.Text.Substring(0, 3)))
-                    command.Parameters.Add(New SqlCeParameter("@Param2", Predios.TextBoxCodPro.Text))
-                    command.Parameters.Add(New SqlCeParameter("@Param3", Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0)))
-                    command.Parameters.Add(New SqlCeParameter("@Param4", BasePS.DataGrid1.Item(BasePS.DataGrid1.CurrentRowIndex, 0)))
                     command.Parameters.Add(New SqlCeParameter("@Param5", NUM_SECU))
                     command.Parameters.Add(New SqlCeParameter("@Param6", DateTimePicker2.Value))
                     command.Parameters.Add(New SqlCeParameter("@Param7", TextBoxCodRes.Text))
