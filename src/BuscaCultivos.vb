@@ -306,9 +306,6 @@ Public Class BuscaCultivos
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles("Nombre Comun").Width = 100
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles("Nombre Cient.").Width = 100
             DataGrid1.TableStyles("CATALOGO_CULTIVO1").GridColumnStyles("Perfil").Width = 1
-            ' No row is current after each refill, so reads based on CurrentRowIndex find no
-            ' chosen row until the user picks one.
-            DataGrid1.CurrentRowIndex = -1
 
         Catch ex As Exception
 

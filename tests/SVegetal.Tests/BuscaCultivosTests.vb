@@ -60,4 +60,25 @@ Public Class BuscaCultivosTests
                    End Sub)
     End Sub
 
+    <Fact>
+    Public Sub EscribirSoloListaYCopiaLoQueSeElige()
+        EnPrograma(Sub()
+                       AbrirPredios(0)
+                       Pulsar(F.Predios, "ButtonModulo")
+                       Pulsar(F.BasePS, "Button1")
+                       Dim B = F.BuscaCultivos, P = F.PrediosCultivo
+                       Pulsar(P, "Button1")
+                       B.TextBoxNom.Text = "m"
+                       Assert.Equal({"Mangifera indica"}, Nombres())
+                       Assert.True(B.Visible And P.TextBoxCodCul.Text = "")
+                       B.MenuItem1.PerformClick()
+                       Assert.Equal("0003", P.TextBoxCodCul.Text)
+                       Pulsar(P, "Button1")
+                       B.TextBoxNom.Text = "s"
+                       Assert.True(B.Visible And P.TextBoxCodCul.Text = "0003")
+                       Assert.Equal("", Mensajes(Sub() Pulsar(P, "Button2")))
+                       Assert.True(B.Visible And P.TextBoxCodCul.Text = "0003")
+                   End Sub)
+    End Sub
+
 End Class

@@ -9,10 +9,9 @@ Public Class PrediosCultivoTests
     End Sub
 
     ' Opens BuscaCultivos with one of PrediosCultivo's buttons and picks the crop found by name
-    ' (with a year and period when it asks for them). The button's refill of a searched grid makes
-    ' BuscaCultivos ask for the year and period at once for "Cultivo Anterior": that box is answered.
+    ' (with a year and period when it asks for them).
     Private Sub Elegir(ByVal boton As String, ByVal nombre As String, Optional ByVal periodo As String = "")
-        Mensajes(Sub() Pulsar(F.PrediosCultivo, boton))
+        Pulsar(F.PrediosCultivo, boton)
         Assert.True(F.BuscaCultivos.Visible)
         Assert.False(F.PrediosCultivo.Visible)
         Assert.Equal(periodo <> "", F.BuscaCultivos.TextBoxPeriodo.Visible)
