@@ -44,9 +44,13 @@ Public Class BaseNOT
     End Sub
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        irNOTveri()
-        BaseNOTVERI.Show()
-        Me.Hide()
+        Try
+            irNOTveri()
+            BaseNOTVERI.Show()
+            Me.Hide()
+        Catch ex As Exception
+            MessageBox.Show(ex.ToString())
+        End Try
     End Sub
     Public Sub irNOTveri()
         BaseNOTVERI.TextBoxProductor.Text = TextBoxPro.Text
@@ -89,79 +93,88 @@ Public Class BaseNOT
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Notificacion.Text = "Registro de Notificaciones E"
-        Dim da As New SqlCeDataAdapter()
-        Dim conn As New SqlCeConnection()
-        Dim comm As New SqlCeCommand()
-        Dim datset As New DataSet()
-        conn.ConnectionString = Login.coneccion1
-        comm.Connection = conn
+        Try
+            Dim da As New SqlCeDataAdapter()
+            Dim conn As New SqlCeConnection()
+            Dim comm As New SqlCeCommand()
+            Dim datset As New DataSet()
+            conn.ConnectionString = Login.coneccion1
+            comm.Connection = conn
 
-        comm.CommandText = "SELECT * FROM OCURRENCIA_VIGFIT WHERE CODI_SEDE_SED=@Param1 AND CODI_PROD_PRO=@Param2 AND CODI_PRED_PRE=@Param3 AND NUME_REGI_DEN=@Param4"
-        comm.Parameters.Add(New SqlCeParameter("@Param1", SqlDbType.NVarChar)).Value = Login.ComboBoxSede.Text.Substring(0, 3)
-        comm.Parameters.Add(New SqlCeParameter("@Param2", SqlDbType.NVarChar)).Value = Predios.TextBoxCodPro.Text
-        comm.Parameters.Add(New SqlCeParameter("@Param3", SqlDbType.NVarChar)).Value = Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0)
-        comm.Parameters.Add(New SqlCeParameter("@Param4", SqlDbType.NVarChar)).Value = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
-        da.SelectCommand = comm
-        ' The adapter opens and closes the connection itself when it is closed.
-        da.Fill(datset)
+            comm.CommandText = "SELECT * FROM OCURRENCIA_VIGFIT WHERE CODI_SEDE_SED=@Param1 AND CODI_PROD_PRO=@Param2 AND CODI_PRED_PRE=@Param3 AND NUME_REGI_DEN=@Param4"
+            comm.Parameters.Add(New SqlCeParameter("@Param1", SqlDbType.NVarChar)).Value = Login.ComboBoxSede.Text.Substring(0, 3)
+            comm.Parameters.Add(New SqlCeParameter("@Param2", SqlDbType.NVarChar)).Value = Predios.TextBoxCodPro.Text
+            comm.Parameters.Add(New SqlCeParameter("@Param3", SqlDbType.NVarChar)).Value = Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0)
+            comm.Parameters.Add(New SqlCeParameter("@Param4", SqlDbType.NVarChar)).Value = DataGrid1.Item(DataGrid1.CurrentRowIndex, 0)
+            da.SelectCommand = comm
+            ' The adapter opens and closes the connection itself when it is closed.
+            da.Fill(datset)
 
-        Notificacion.Show()
-        Notificacion.TextBoxPro.Text = TextBoxPro.Text
-        Notificacion.TextBoxPre.Text = TextBoxPre.Text
+            Notificacion.Show()
+            Notificacion.TextBoxPro.Text = TextBoxPro.Text
+            Notificacion.TextBoxPre.Text = TextBoxPre.Text
 
-        ' Rows(0) throws when no record matches. Items 4 to 12 depend on the column order of the
-        ' table returned by SELECT *.
-        If datset.Tables(0).Rows(0).Item(4).ToString.Trim = "A" Then
-            Notificacion.RadioButtonAlmacen.Checked = True
-            Notificacion.RadioButtonCampo.Checked = False
-        Else
-            Notificacion.RadioButtonAlmacen.Checked = False
-            Notificacion.RadioButtonCampo.Checked = True
-        End If
-        Dim i As Integer
-        ' Picks the first item whose text ends with the stored code; setting i to Count ends the
-        ' loop. With no match, the index left from the last use stays.
-        For i = 0 To Notificacion.ComboBoxMedios.Items.Count - 1
-            If Notificacion.ComboBoxMedios.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(5).ToString.Trim) Then
-                Notificacion.ComboBoxMedios.SelectedIndex = i
-                i = Notificacion.ComboBoxMedios.Items.Count
+            ' Rows(0) throws when no record matches, and the Catch shows it. Items 4 to 12 depend on
+            ' the column order of the table returned by SELECT *.
+            If datset.Tables(0).Rows(0).Item(4).ToString.Trim = "A" Then
+                Notificacion.RadioButtonAlmacen.Checked = True
+                Notificacion.RadioButtonCampo.Checked = False
+            Else
+                Notificacion.RadioButtonAlmacen.Checked = False
+                Notificacion.RadioButtonCampo.Checked = True
             End If
-        Next
-        For i = 0 To Notificacion.ComboBoxFuente.Items.Count - 1
-            If Notificacion.ComboBoxFuente.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(6).ToString.Trim) Then
-                Notificacion.ComboBoxFuente.SelectedIndex = i
-                i = Notificacion.ComboBoxFuente.Items.Count
-            End If
-        Next
+            Dim i As Integer
+            ' Picks the first item whose text ends with the stored code; setting i to Count ends the
+            ' loop. With no match, nothing is selected.
+            Notificacion.ComboBoxMedios.SelectedIndex = -1
+            For i = 0 To Notificacion.ComboBoxMedios.Items.Count - 1
+                If Notificacion.ComboBoxMedios.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(5).ToString.Trim) Then
+                    Notificacion.ComboBoxMedios.SelectedIndex = i
+                    i = Notificacion.ComboBoxMedios.Items.Count
+                End If
+            Next
+            Notificacion.ComboBoxFuente.SelectedIndex = -1
+            For i = 0 To Notificacion.ComboBoxFuente.Items.Count - 1
+                If Notificacion.ComboBoxFuente.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(6).ToString.Trim) Then
+                    Notificacion.ComboBoxFuente.SelectedIndex = i
+                    i = Notificacion.ComboBoxFuente.Items.Count
+                End If
+            Next
 
-        For i = 0 To Notificacion.ComboBoxNombreFuente.Items.Count - 1
-            If Notificacion.ComboBoxNombreFuente.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(7).ToString.Trim) Then
-                Notificacion.ComboBoxNombreFuente.SelectedIndex = i
-                i = Notificacion.ComboBoxNombreFuente.Items.Count
-            End If
-        Next
+            Notificacion.ComboBoxNombreFuente.SelectedIndex = -1
+            For i = 0 To Notificacion.ComboBoxNombreFuente.Items.Count - 1
+                If Notificacion.ComboBoxNombreFuente.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(7).ToString.Trim) Then
+                    Notificacion.ComboBoxNombreFuente.SelectedIndex = i
+                    i = Notificacion.ComboBoxNombreFuente.Items.Count
+                End If
+            Next
 
-        ' A null date here makes the assignment throw.
-        Notificacion.DateTimePickerInicio.Value = datset.Tables(0).Rows(0).Item(8)
-        Notificacion.DateTimePickerNot.Value = datset.Tables(0).Rows(0).Item(9)
+            ' A null date here makes the assignment throw.
+            Notificacion.DateTimePickerInicio.Value = datset.Tables(0).Rows(0).Item(8)
+            Notificacion.DateTimePickerNot.Value = datset.Tables(0).Rows(0).Item(9)
 
-        Notificacion.TextBoxNotificador.Text = datset.Tables(0).Rows(0).Item(10).ToString
-        Notificacion.TextBoxDescrip.Text = datset.Tables(0).Rows(0).Item(11).ToString
-        For i = 0 To Notificacion.ComboBoxExpl.Items.Count - 1
-            If Notificacion.ComboBoxExpl.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(12).ToString.Trim) Then
-                Notificacion.ComboBoxExpl.SelectedIndex = i
-                i = Notificacion.ComboBoxExpl.Items.Count
-            End If
-        Next
-        Notificacion.LabelGrabar.Text = "s"
-        Notificacion.Show()
-        Me.Hide()
+            Notificacion.TextBoxNotificador.Text = datset.Tables(0).Rows(0).Item(10).ToString
+            Notificacion.TextBoxDescrip.Text = datset.Tables(0).Rows(0).Item(11).ToString
+            Notificacion.ComboBoxExpl.SelectedIndex = -1
+            For i = 0 To Notificacion.ComboBoxExpl.Items.Count - 1
+                If Notificacion.ComboBoxExpl.Items(i).ToString.EndsWith(datset.Tables(0).Rows(0).Item(12).ToString.Trim) Then
+                    Notificacion.ComboBoxExpl.SelectedIndex = i
+                    i = Notificacion.ComboBoxExpl.Items.Count
+                End If
+            Next
+            Notificacion.LabelGrabar.Text = "s"
+            Notificacion.Show()
+            Me.Hide()
+        Catch ex As Exception
+            Notificacion.Hide()
+            MessageBox.Show(ex.ToString())
+        End Try
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim conexion As New SqlCeConnection()
         Try
             Dim cmd As SqlCeCommand
-            Dim conexion As New SqlCeConnection()
             Dim datset As New DataSet
 
             conexion.ConnectionString = Login.coneccion1
@@ -196,6 +209,7 @@ Public Class BaseNOT
             ' instead.
             Predios.irNOT()
         Catch ex As Exception
+            conexion.Close()
             MessageBox.Show(ex.ToString())
         End Try
     End Sub

@@ -29,6 +29,17 @@ Public Class BaseNOTTests
     End Sub
 
     <Fact>
+    Public Sub SinNotificacionesEditarAvisaYNoSale()
+        EnPrograma(Sub()
+                       AbrirPredios(1, 2)
+                       Pulsar(F.Predios, "ButtonModulo")
+                       Assert.Empty(Filas(F.BaseNOT.DataGrid1))
+                       Assert.NotEmpty(Mensajes(Sub() Pulsar(F.BaseNOT, "Button2")))
+                       Assert.True(F.BaseNOT.Visible And Not F.Notificacion.Visible)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BorrarEliminaLaNotificacion()
         EnPrograma(Sub()
                        AbrirPredios(1)

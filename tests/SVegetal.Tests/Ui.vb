@@ -86,6 +86,16 @@ Module Ui
         Return ds.Tables(0)
     End Function
 
+    ' Runs a statement on sv_pda.sdf through the program's SqlCe classes, to set up a case.
+    Sub Ejecutar(ByVal sql As String)
+        Dim conexion As New System.Data.SqlServerCe.SqlCeConnection With {.ConnectionString = F.Login.coneccion1}
+        Dim comando As System.Data.SqlServerCe.SqlCeCommand = conexion.CreateCommand
+        comando.CommandText = sql
+        conexion.Open()
+        comando.ExecuteNonQuery()
+        conexion.Close()
+    End Sub
+
     ' Runs accion, answering each message box it shows with respuesta; returns their texts, joined
     ' by "|".
     Function Mensajes(ByVal accion As Action, Optional ByVal respuesta As DialogResult = DialogResult.OK) As String
