@@ -112,8 +112,7 @@ Public Class BaseNOTVERI
             adapter.SelectCommand = comando1
             adapter.Fill(dsOcuVegVeri)
             ' Verificacion is shown before its fields are filled. If any later lookup throws, the
-            ' empty catch swallows it, Verificacion stays visible with only the fields set so far,
-            ' and this form is not hidden.
+            ' Catch hides it again and shows the error, and this form stays.
             Verificacion.Show()
 
             Verificacion.TextBoxPre.Text = Me.TextBoxPredio.Text
@@ -182,8 +181,8 @@ Public Class BaseNOTVERI
             adapter.Fill(ds)
 
             Verificacion.ComboBoxVariedad.Items.Clear()
-            ' The blank first entry is what an empty variety code selects, since every item ends
-            ' with "".
+            ' The blank first entry is what an empty variety code selects, since it ends with a
+            ' space.
             Verificacion.ComboBoxVariedad.Items.Add("                                                                ")
 
             For i = 0 To ds.Tables(0).Rows.Count - 1
@@ -194,7 +193,7 @@ Public Class BaseNOTVERI
 
             NumRegVeri = -1
             For i = 0 To Verificacion.ComboBoxVariedad.Items.Count - 1
-                If Verificacion.ComboBoxVariedad.Items(i).ToString.EndsWith(dsOcuVegVeri.Tables(0).Rows(0).Item(2).ToString.Trim) Then
+                If Verificacion.ComboBoxVariedad.Items(i).ToString.EndsWith(" " + dsOcuVegVeri.Tables(0).Rows(0).Item(2).ToString.Trim) Then
                     NumRegVeri = i
                     i = Verificacion.ComboBoxVariedad.Items.Count
                 End If
@@ -215,7 +214,7 @@ Public Class BaseNOTVERI
 
             NumRegVeri = -1
             For i = 0 To Verificacion.ComboBoxFen.Items.Count - 1
-                If Verificacion.ComboBoxFen.Items(i).ToString.EndsWith(dsOcuVegVeri.Tables(0).Rows(0).Item(4).ToString.Trim) Then
+                If Verificacion.ComboBoxFen.Items(i).ToString.EndsWith(" " + dsOcuVegVeri.Tables(0).Rows(0).Item(4).ToString.Trim) Then
                     NumRegVeri = i
                     i = Verificacion.ComboBoxFen.Items.Count
                 End If
@@ -308,7 +307,8 @@ Public Class BaseNOTVERI
             Verificacion.ComboBoxOrgano.SelectedIndex = NumRegVeri
             Me.Hide()
         Catch ex As Exception
-
+            Verificacion.Hide()
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 

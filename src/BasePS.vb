@@ -62,6 +62,8 @@ Public Class BasePS
                 MessageBox.Show("Seleccione un Cultivo...")
             End If
         Catch ex As Exception
+            BasePSI.Hide()
+            MessageBox.Show(ex.ToString)
         End Try
     End Sub
 
@@ -162,19 +164,19 @@ Public Class BasePS
         dsIp.Tables.Clear()
         sqlda.Fill(dsIp)
         PrediosCultivo.ComboBoxCultivar.Items.Clear()
-        ' The blank first item lets the combo show "no cultivar". Because EndsWith("") is true, an
+        ' The blank first item lets the combo show "no cultivar". Because it ends with a space, an
         ' empty stored code selects this entry.
         PrediosCultivo.ComboBoxCultivar.Items.Add("                                                 ")
         Dim R As Integer
         For R = 0 To dsIp.Tables(0).Rows.Count - 1
             ' Each item is name, padding, then code. Selection relies on the code being at the end
-            ' of the text.
+            ' of the text, after a space.
             PrediosCultivo.ComboBoxCultivar.Items.Add(dsIp.Tables(0).Rows(R).Item(0).ToString & "                                                 " & dsIp.Tables(0).Rows(R).Item(1).ToString.Trim)
         Next
         For R = 0 To PrediosCultivo.ComboBoxCultivar.Items.Count - 1
             ' The stored cultivar code is the next column after the crop code used to build the
             ' list: 1→2, 11→12, 13→14, 15→16.
-            If PrediosCultivo.ComboBoxCultivar.Items.Item(R).ToString.EndsWith(ds.Tables(0).Rows(0).Item(2).ToString.Trim) Then
+            If PrediosCultivo.ComboBoxCultivar.Items.Item(R).ToString.EndsWith(" " & ds.Tables(0).Rows(0).Item(2).ToString.Trim) Then
                 ' With no match the combo stays at -1, because Items.Clear reset it.
                 PrediosCultivo.ComboBoxCultivar.SelectedIndex = R
                 ' Setting R to Count ends the loop after the first match.
@@ -202,7 +204,7 @@ Public Class BasePS
             PrediosCultivo.ComboBoxCultivarAnte.Items.Add(dsIp.Tables(0).Rows(R).Item(0).ToString & "                                                 " & dsIp.Tables(0).Rows(R).Item(1).ToString.Trim)
         Next
         For R = 0 To PrediosCultivo.ComboBoxCultivarAnte.Items.Count - 1
-            If PrediosCultivo.ComboBoxCultivarAnte.Items.Item(R).ToString.EndsWith(ds.Tables(0).Rows(0).Item(12).ToString.Trim) Then
+            If PrediosCultivo.ComboBoxCultivarAnte.Items.Item(R).ToString.EndsWith(" " & ds.Tables(0).Rows(0).Item(12).ToString.Trim) Then
                 PrediosCultivo.ComboBoxCultivarAnte.SelectedIndex = R
                 R = PrediosCultivo.ComboBoxCultivarAnte.Items.Count
             End If
@@ -225,7 +227,7 @@ Public Class BasePS
             PrediosCultivo.ComboBoxCultivarCir1.Items.Add(dsIp.Tables(0).Rows(R).Item(0).ToString & "                                                 " & dsIp.Tables(0).Rows(R).Item(1).ToString.Trim)
         Next
         For R = 0 To PrediosCultivo.ComboBoxCultivarCir1.Items.Count - 1
-            If PrediosCultivo.ComboBoxCultivarCir1.Items.Item(R).ToString.EndsWith(ds.Tables(0).Rows(0).Item(14).ToString.Trim) Then
+            If PrediosCultivo.ComboBoxCultivarCir1.Items.Item(R).ToString.EndsWith(" " & ds.Tables(0).Rows(0).Item(14).ToString.Trim) Then
                 PrediosCultivo.ComboBoxCultivarCir1.SelectedIndex = R
                 R = PrediosCultivo.ComboBoxCultivarCir1.Items.Count
             End If
@@ -248,7 +250,7 @@ Public Class BasePS
             PrediosCultivo.ComboBoxCultivarCir2.Items.Add(dsIp.Tables(0).Rows(R).Item(0).ToString & "                                                 " & dsIp.Tables(0).Rows(R).Item(1).ToString.Trim)
         Next
         For R = 0 To PrediosCultivo.ComboBoxCultivarCir2.Items.Count - 1
-            If PrediosCultivo.ComboBoxCultivarCir2.Items.Item(R).ToString.EndsWith(ds.Tables(0).Rows(0).Item(16).ToString.Trim) Then
+            If PrediosCultivo.ComboBoxCultivarCir2.Items.Item(R).ToString.EndsWith(" " & ds.Tables(0).Rows(0).Item(16).ToString.Trim) Then
                 PrediosCultivo.ComboBoxCultivarCir2.SelectedIndex = R
                 R = PrediosCultivo.ComboBoxCultivarCir2.Items.Count
             End If
@@ -289,9 +291,9 @@ Public Class BasePS
     ''' Deletes the selected crop by the same key the edit uses: producer, plot and register number.
     ''' </summary>
     Private Sub Button3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim sqlcn As SqlCeConnection = New SqlCeConnection
         Try
             Dim sqlda As New SqlCeDataAdapter
-            Dim sqlcn As SqlCeConnection = New SqlCeConnection
             Dim sqlcmd As New SqlCeCommand
             Dim ds As New DataSet
 
@@ -310,6 +312,8 @@ Public Class BasePS
             sqlcn.Close()
 
         Catch ex As Exception
+            sqlcn.Close()
+            MessageBox.Show(ex.ToString)
         End Try
         ' This runs outside the Try, so it is called even when the delete throws.
         Predios.irPS()

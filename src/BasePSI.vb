@@ -59,7 +59,7 @@ Public Class BasePSI
             PSInsp.ComboBoxFenologia.Items.Clear()
             For i = 0 To dtset.Tables(0).Rows.Count - 1
                 ' Each item is the description, then 40 spaces, then the code. Button2_Click
-                ' relies on the code coming last when it matches with EndsWith.
+                ' relies on the code coming last, after a space, when it matches with EndsWith.
                 PSInsp.ComboBoxFenologia.Items.Add(dtset.Tables(0).Rows(i).Item(0).ToString + "                                        " + dtset.Tables(0).Rows(i).Item(1).ToString)
             Next
             ' Clearing the selection keeps values from an earlier record from carrying over into
@@ -81,7 +81,8 @@ Public Class BasePSI
             irBasePlagas()
             Me.Hide()
         Catch ex As Exception
-
+            BasePSIP.Hide()
+            MessageBox.Show(ex.ToString)
         End Try
         End Sub
 
@@ -148,7 +149,7 @@ Public Class BasePSI
             PSInsp.TextBoxNomRes.Text = dtset.Tables(0).Rows(0).Item(15).ToString
             PSInsp.TextBoxCodRes.Text = dtset.Tables(0).Rows(0).Item(5).ToString
             For i = 0 To PSInsp.ComboBoxFenologia.Items.Count - 1
-                If PSInsp.ComboBoxFenologia.Items(i).ToString.EndsWith(dtset.Tables(0).Rows(0).Item(6).ToString.Trim) Then
+                If PSInsp.ComboBoxFenologia.Items(i).ToString.EndsWith(" " + dtset.Tables(0).Rows(0).Item(6).ToString.Trim) Then
                     PSInsp.ComboBoxFenologia.SelectedIndex = i
                     ' Setting i to Count ends the loop after this pass, so the first matching item
                     ' wins.
@@ -185,8 +186,8 @@ Public Class BasePSI
     End Sub
 
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim conn As New SqlCeConnection
         Try
-            Dim conn As New SqlCeConnection
             conn.ConnectionString = Login.coneccion1
             Dim cmd As SqlCeCommand = conn.CreateCommand()
             ' Only rows with PDA=1 are deleted.
@@ -215,6 +216,7 @@ Public Class BasePSI
             conn.Close()
             MessageBox.Show("Registro Eliminado...")
         Catch ex As Exception
+            conn.Close()
             MessageBox.Show(ex.ToString)
         End Try
         ' This sits outside the Try, so the BasePS list is reloaded even when the delete fails.

@@ -38,6 +38,20 @@ Public Class BaseNOTVERITests
     End Sub
 
     <Fact>
+    Public Sub EditarSinEtapaNoEligeNingunaYSinVerificadorAvisaYNoSale()
+        EnPrograma(Sub()
+                       Ejecutar("UPDATE OCURRENCIA_VIGFIT_CULTIVO SET CODI_NIVE_UNO=''")
+                       AbrirVerificaciones()
+                       Pulsar(F.BaseNOTVERI, "Button2")
+                       Assert.Equal(-1, F.Verificacion.ComboBoxFen.SelectedIndex)
+                       F.Verificacion.MenuItem2.PerformClick()
+                       Ejecutar("UPDATE OCURRENCIA_VIGFIT_CULTIVO SET CODI_EMPL_PER='E009'")
+                       Assert.NotEmpty(Mensajes(Sub() Pulsar(F.BaseNOTVERI, "Button2")))
+                       Assert.True(F.BaseNOTVERI.Visible And Not F.Verificacion.Visible)
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BorrarPreguntaYSoloEliminaConSi()
         EnPrograma(Sub()
                        AbrirVerificaciones()

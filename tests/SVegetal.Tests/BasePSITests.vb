@@ -28,6 +28,11 @@ Public Class BasePSITests
                        Assert.Equal({"Registro Inspección E", "s", "La Esperanza", "E001", "Carlos Perez", "Floración 02", "Templado", "Media", "Húmedo", "Soleado", "Sin novedad"},
                                     {P.Text, P.LabelGrabar.Text, P.TextBoxPredio.Text, P.TextBoxCodRes.Text, P.TextBoxNomRes.Text, Item(P.ComboBoxFenologia.Text), P.ComboBoxTemp.Text, P.ComboBoxHumedad.Text, P.ComboBoxSuelo.Text, P.TextBoxClima.Text, P.TextBoxObs.Text})
                        Assert.Equal(New Date(2012, 3, 10, 9, 0, 0), P.DateTimePicker2.Value)
+                       ' A stage stored empty selects none, not the first.
+                       Ejecutar("UPDATE PREDIO_PILOTO_SUPERVISION SET CODI_NIVE_UNO='' WHERE CODI_SECU_SEC=2")
+                       F.BasePSI.DataGrid1.CurrentRowIndex = 1
+                       Pulsar(F.BasePSI, "Button2")
+                       Assert.Equal({"Ana Torres", "-1"}, {P.TextBoxNomRes.Text, CStr(P.ComboBoxFenologia.SelectedIndex)})
                    End Sub)
     End Sub
 
