@@ -108,19 +108,19 @@ Public Class Notificacion
 
             If c_error.Length = 0 Then
                 'FIN VALIDAR
+                Dim cn1 As New SqlCeConnection
                 Try
                     Dim Fl_ALMAC_CAMP As String
                     Dim NUMR_REGI As String = ""
                     Dim ad1 As New SqlCeDataAdapter
-                    Dim cn1 As New SqlCeConnection
                     Dim cm1 As New SqlCeCommand
                     Dim ds1 As New DataSet
 
                     cn1.ConnectionString = Login.coneccion1
                     cm1.Connection = cn1
                     ' The registration number is the highest existing one for this site, producer
-                    ' and plot plus one. The rows are sorted descending, so row 0 holds the
-                    ' highest.
+                    ' and plot plus one. The numbers are text, so the descending order puts "9"
+                    ' before "10": every row is read for the highest.
                     cm1.CommandText = "SELECT NUME_REGI_DEN FROM OCURRENCIA_VIGFIT WHERE CODI_SEDE_SED=@Sede AND CODI_PROD_PRO=@Prod AND CODI_PRED_PRE=@Pred ORDER BY NUME_REGI_DEN DESC"
                     cm1.Parameters.Add(New SqlCeParameter("@Sede", Login.ComboBoxSede.Text.Substring(0, 3)))
                     cm1.Parameters.Add(New SqlCeParameter("@Prod", Predios.TextBoxCodPro.Text))
@@ -133,9 +133,11 @@ Public Class Notificacion
                         NUMR_REGI = "1"
                     Else
 
-                        ' For example, a highest value of "7" gives "8". Val returns 0 for text
+                        ' For example, a highest value of "10" gives "11". Val returns 0 for text
                         ' that does not start with a number, which gives "1".
-                        NUMR_REGI = (Val(ds1.Tables(0).Rows(0).Item(0).ToString) + 1).ToString
+                        For Each fila As DataRow In ds1.Tables(0).Rows
+                            If Val(fila.Item(0).ToString) >= Val(NUMR_REGI) Then NUMR_REGI = (Val(fila.Item(0).ToString) + 1).ToString
+                        Next
 
                     End If
 
@@ -234,6 +236,7 @@ Public Class Notificacion
                 Catch ex As Exception
                     ' Any failure shows the full exception text, and the save flag keeps its value
                     ' so the user can retry.
+                    cn1.Close()
                     MessageBox.Show(ex.ToString())
                 End Try
             Else

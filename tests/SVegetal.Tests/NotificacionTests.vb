@@ -44,6 +44,26 @@ Public Class NotificacionTests
     End Sub
 
     <Fact>
+    Public Sub GrabarNumeraTrasElMayorAunqueSeaTexto()
+        EnPrograma(Sub()
+                       For Each numero As String In {"9", "10"}
+                           Ejecutar("INSERT INTO OCURRENCIA_VIGFIT (CODI_SEDE_SED, NUME_REGI_DEN, CODI_PROD_PRO, CODI_PRED_PRE) VALUES ('028', '" & numero & "', '1000000001', '1500000001')")
+                       Next
+                       NuevaNotificacion()
+                       Dim N = F.Notificacion
+                       N.RadioButtonCampo.Checked = True
+                       N.ComboBoxMedios.SelectedIndex = 0
+                       N.ComboBoxFuente.SelectedIndex = 0
+                       N.ComboBoxNombreFuente.SelectedIndex = 0
+                       N.TextBoxNotificador.Text = "Juan Quispe"
+                       N.TextBoxDescrip.Text = "Manchas"
+                       N.ComboBoxExpl.SelectedIndex = 0
+                       Assert.Equal("Registro Guardado...", Mensajes(Sub() N.MenuItem1.PerformClick()))
+                       Assert.Equal({"1", "10", "11", "9"}, Tabla("SELECT NUME_REGI_DEN FROM OCURRENCIA_VIGFIT ORDER BY NUME_REGI_DEN").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GrabarActualizaLaEditada()
         EnPrograma(Sub()
                        AbrirPredios(1)
