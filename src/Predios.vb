@@ -233,8 +233,8 @@ Public Class Predios
             Try
                 ' Item 15 is split at its first space into paternal and maternal surnames. For
                 ' example, "Quispe Mamani Rojas" gives "Quispe" and "Mamani Rojas". Without a
-                ' space, IndexOf returns -1, Substring throws, and both fields keep their earlier
-                ' text.
+                ' space, IndexOf returns -1, Substring throws, and the whole text is the paternal
+                ' surname.
                 EditarPredio.TextBoxApaterno.Text = ds.Tables(0).Rows(0).Item(15).ToString.Trim.Substring(0, ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" "))
                 EditarPredio.TextBoxAmaterno.Text = ds.Tables(0).Rows(0).Item(15).ToString.Trim.Substring(ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" ") + 1, ds.Tables(0).Rows(0).Item(15).ToString.Trim.Length - (ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" ") + 1))
             Catch ex As Exception
@@ -244,7 +244,8 @@ Public Class Predios
                 EditarPredio.TextBoxApaterno.Text = ds.Tables(0).Rows(0).Item(15).ToString.Trim.Substring(0, ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" "))
                 EditarPredio.TextBoxAmaterno.Text = ds.Tables(0).Rows(0).Item(15).ToString.Trim.Substring(ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" ") + 1, ds.Tables(0).Rows(0).Item(15).ToString.Trim.Length - (ds.Tables(0).Rows(0).Item(15).ToString.Trim.IndexOf(" ") + 1))
             Catch ex As Exception
-
+                EditarPredio.TextBoxApaterno.Text = ds.Tables(0).Rows(0).Item(15).ToString.Trim
+                EditarPredio.TextBoxAmaterno.Text = ""
             End Try
 
             EditarPredio.TextBoxNombres.Text = ds.Tables(0).Rows(0).Item(16).ToString
@@ -270,8 +271,12 @@ Public Class Predios
             End If
 
             ' This query resolves the plot's own location (the _PRE columns). The next one
-            ' resolves the _PRO columns. If either fails, the remaining location fields are left
-            ' as they were.
+            ' resolves the _PRO columns. The fields are cleared first, so if either fails, the
+            ' remaining location fields are left empty.
+            EditarPredio.TextBoxUdepartamento.Text = ""
+            EditarPredio.TextBoxUprovincia.Text = ""
+            EditarPredio.TextBoxUdistrito.Text = ""
+            EditarPredio.ComboBoxDepartamento.SelectedIndex = -1
             Try
                 cmd.CommandText = "SELECT TDEPARTAMENTOS.NOMB_DPTO_DPT, TPROVINCIAS.NOMB_PROV_TPR, TDISTRITOS.NOMB_DIST_TDI FROM TDEPARTAMENTOS, TPROVINCIAS, " & _
                                 " TDISTRITOS, PREDIOS_PADRON " & _
@@ -312,9 +317,9 @@ Public Class Predios
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim db As New SqlCeConnection
         Try
             Dim da As New SqlCeDataAdapter
-            Dim db As New SqlCeConnection
             Dim cmd As New SqlCeCommand
             Dim ds As New DataSet
             db.ConnectionString = Login.coneccion1
@@ -346,9 +351,10 @@ Public Class Predios
             End If
 
         Catch ex As Exception
-
+            db.Close()
+            MessageBox.Show(ex.ToString)
         End Try
-        ' The list is reloaded whatever the outcome, because errors above are swallowed silently.
+        ' The list is reloaded whatever the outcome.
         Productores.IrPredios()
 
     End Sub

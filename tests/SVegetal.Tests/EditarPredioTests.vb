@@ -45,6 +45,22 @@ Public Class EditarPredioTests
     End Sub
 
     <Fact>
+    Public Sub EditarOtroPredioNoArrastraApellidosNiUbicacion()
+        EnPrograma(Sub()
+                       Ejecutar("UPDATE PREDIOS_PADRON SET APEL_PROP_PRE='Rojas', CODI_DIST_PRE='09', CODI_DIST_PRO='09' WHERE CODI_PRED_PRE='1500000002'")
+                       AbrirPredios(0)
+                       Editar("1500000001")
+                       Dim E = F.EditarPredio
+                       Assert.Equal({"Quispe", "Mamani", "Aucallama", "Lima"}, {E.TextBoxApaterno.Text, E.TextBoxAmaterno.Text, E.TextBoxUdistrito.Text, E.ComboBoxDepartamento.Text})
+                       E.MenuItem2.PerformClick()
+                       Editar("1500000002")
+                       Assert.Equal({"Rojas", "", "", "", "", "", "", ""},
+                                    {E.TextBoxApaterno.Text, E.TextBoxAmaterno.Text, E.TextBoxUdepartamento.Text, E.TextBoxUprovincia.Text, E.TextBoxUdistrito.Text,
+                                     E.ComboBoxDepartamento.Text, E.ComboBoxProvincia.Text, E.ComboBoxDistrito.Text})
+                   End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RehusaUnPredioSinNombreNiArea()
         EnPrograma(Sub()
                        AbrirPredios(0)
