@@ -7,6 +7,19 @@ Public Class NotificacionTests
         Pulsar(F.BaseNOT, "Button1")
     End Sub
 
+    ' Fills every field of a new notification.
+    Sub Llenar(ByVal N As S_Vegetal.Notificacion)
+        N.RadioButtonAlmacen.Checked = True
+        N.ComboBoxMedios.SelectedIndex = 2
+        N.ComboBoxFuente.SelectedIndex = 0
+        N.ComboBoxNombreFuente.SelectedIndex = 1
+        N.DateTimePickerInicio.Value = New Date(2012, 3, 1)
+        N.DateTimePickerNot.Value = New Date(2012, 3, 2)
+        N.TextBoxNotificador.Text = "Rosa Chavez"
+        N.TextBoxDescrip.Text = "Hojas amarillas"
+        N.ComboBoxExpl.SelectedIndex = 0
+    End Sub
+
     <Fact>
     Public Sub ListaMediosFuentesYLosAgentesDeLaSede()
         EnPrograma(Sub()
@@ -25,15 +38,7 @@ Public Class NotificacionTests
         EnPrograma(Sub()
                        NuevaNotificacion()
                        Dim N = F.Notificacion
-                       N.RadioButtonAlmacen.Checked = True
-                       N.ComboBoxMedios.SelectedIndex = 2
-                       N.ComboBoxFuente.SelectedIndex = 0
-                       N.ComboBoxNombreFuente.SelectedIndex = 1
-                       N.DateTimePickerInicio.Value = New Date(2012, 3, 1)
-                       N.DateTimePickerNot.Value = New Date(2012, 3, 2)
-                       N.TextBoxNotificador.Text = "Rosa Chavez"
-                       N.TextBoxDescrip.Text = "Hojas amarillas"
-                       N.ComboBoxExpl.SelectedIndex = 0
+                       Llenar(N)
                        Assert.Equal("Registro Guardado...", Mensajes(Sub() N.MenuItem1.PerformClick()))
                        Assert.Equal("El registro ya fue guardado...", Mensajes(Sub() N.MenuItem1.PerformClick()))
                        Dim filas As DataTable = Tabla("SELECT * FROM OCURRENCIA_VIGFIT ORDER BY NUME_REGI_DEN")
@@ -51,13 +56,7 @@ Public Class NotificacionTests
                        Next
                        NuevaNotificacion()
                        Dim N = F.Notificacion
-                       N.RadioButtonCampo.Checked = True
-                       N.ComboBoxMedios.SelectedIndex = 0
-                       N.ComboBoxFuente.SelectedIndex = 0
-                       N.ComboBoxNombreFuente.SelectedIndex = 0
-                       N.TextBoxNotificador.Text = "Juan Quispe"
-                       N.TextBoxDescrip.Text = "Manchas"
-                       N.ComboBoxExpl.SelectedIndex = 0
+                       Llenar(N)
                        Assert.Equal("Registro Guardado...", Mensajes(Sub() N.MenuItem1.PerformClick()))
                        Assert.Equal({"1", "10", "11", "9"}, Tabla("SELECT NUME_REGI_DEN FROM OCURRENCIA_VIGFIT ORDER BY NUME_REGI_DEN").Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))))
                    End Sub)
