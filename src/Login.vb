@@ -6,8 +6,8 @@ Partial Public Class Login
     '   Declaración de variables  '
     '-----------------------------'
     '-----------------------------'
-    Public coneccion1 As String = "Data Source =" & Chr(34) & DLLPath(True).Replace("file:\", "") & "sv_pda.sdf" & Chr(34) & "; Password =" & Chr(34) & "your_password" & Chr(34) & "; Max Database Size=256;"
-    Public coneccion2 As String = "Data Source =" & Chr(34) & DLLPath(True).Replace("file:\", "") & "sv_pda2.sdf" & Chr(34) & "; Password =" & Chr(34) & "your_password" & Chr(34) & "; Max Database Size=256;"
+    Public coneccion1 As String = "Data Source =" & ControlChars.Quote & DLLPath(True).Replace("file:\", "") & "sv_pda.sdf" & ControlChars.Quote & "; Password =" & ControlChars.Quote & "your_password" & ControlChars.Quote & "; Max Database Size=256;"
+    Public coneccion2 As String = "Data Source =" & ControlChars.Quote & DLLPath(True).Replace("file:\", "") & "sv_pda2.sdf" & ControlChars.Quote & "; Password =" & ControlChars.Quote & "your_password" & ControlChars.Quote & "; Max Database Size=256;"
     Public coneccion3 As String = DLLPath(True).Replace("file:\", "")
     Dim adapter As New SqlCeDataAdapter
     Dim connection As New SqlCeConnection
@@ -49,16 +49,16 @@ Partial Public Class Login
         '   Control Cajas      '
         '----------------------'
         If ComboBoxSede.Text = "" Then
-            mensajes = mensajes + "* Seleccione una Sede." + Chr(13) & Chr(10)
+            mensajes = mensajes + "* Seleccione una Sede." + vbCrLf
         End If
         If ComboBoxModulo.Text = "" Then
-            mensajes = mensajes + "* Seleccione un Módulo." + Chr(13) & Chr(10)
+            mensajes = mensajes + "* Seleccione un Módulo." + vbCrLf
         End If
         If ComboBoxUsuario.Text = "" Then
-            mensajes = mensajes + "* Seleccione un Usuario." + Chr(13) & Chr(10)
+            mensajes = mensajes + "* Seleccione un Usuario." + vbCrLf
         End If
         If TextBoxContraseña.Text = "" Then
-            mensajes = mensajes + "* Escriba una Contraseña." + Chr(13) & Chr(10)
+            mensajes = mensajes + "* Escriba una Contraseña." + vbCrLf
         End If
         '----------------------'
         '---------------------'
