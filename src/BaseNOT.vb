@@ -175,7 +175,6 @@ Public Class BaseNOT
         Dim conexion As New SqlCeConnection()
         Try
             Dim cmd As SqlCeCommand
-            Dim datset As New DataSet
 
             conexion.ConnectionString = Login.coneccion1
             cmd = conexion.CreateCommand

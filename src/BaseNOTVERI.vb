@@ -103,7 +103,7 @@ Public Class BaseNOTVERI
             ' The sede code is the first three characters of the combo text. Shorter text throws
             ' ArgumentOutOfRangeException.
             comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@sede", Login.ComboBoxSede.Text.Substring(0, 3)))
-            comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@prod", Predios.TextBoxCodPro.Text.ToString))
+            comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@prod", Predios.TextBoxCodPro.Text))
             ' The key is built from the current row of three grids, column 0 each. An empty grid
             ' gives CurrentRowIndex -1, and Item then throws.
             comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@pred", Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0).ToString))
@@ -318,14 +318,13 @@ Public Class BaseNOTVERI
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim conexion As New SqlServerCe.SqlCeConnection
         Dim comando1 As New SqlServerCe.SqlCeCommand
-        Dim ds As New DataSet
 
         conexion.ConnectionString = Login.coneccion1
 
         comando1.Connection = conexion
         comando1.CommandText = "DELETE FROM OCURRENCIA_VIGFIT_CULTIVO WHERE CODI_SEDE_SED=@sede AND CODI_PROD_PRO=@prod AND CODI_PRED_PRE=@pred AND NUME_REGI_DEN=@regi AND CORRELATIVO=@corr"
         comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@sede", Login.ComboBoxSede.Text.Substring(0, 3)))
-        comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@prod", Predios.TextBoxCodPro.Text.ToString))
+        comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@prod", Predios.TextBoxCodPro.Text))
         comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@pred", Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 0).ToString))
         comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@regi", BaseNOT.DataGrid1.Item(BaseNOT.DataGrid1.CurrentRowIndex, 0).ToString))
         comando1.Parameters.Add(New SqlServerCe.SqlCeParameter("@corr", DataGrid1.Item(DataGrid1.CurrentRowIndex, 0).ToString))

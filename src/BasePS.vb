@@ -293,9 +293,7 @@ Public Class BasePS
     Private Sub Button3_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim sqlcn As SqlCeConnection = New SqlCeConnection
         Try
-            Dim sqlda As New SqlCeDataAdapter
             Dim sqlcmd As New SqlCeCommand
-            Dim ds As New DataSet
 
             sqlcn.ConnectionString = Login.coneccion1
             sqlcmd.Connection = sqlcn

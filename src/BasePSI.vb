@@ -88,8 +88,8 @@ Public Class BasePSI
 
     Sub irBasePlagas()
         BasePSIP.TextBoxPro.Text = Predios.TextBoxNomPro.Text
-        BasePSIP.TextBoxPre.Text = CType(Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 1), String)
-        BasePSIP.TextBoxCul.Text = CType(BasePS.DataGrid1.Item(BasePS.DataGrid1.CurrentRowIndex, 1), String)
+        BasePSIP.TextBoxPre.Text = Predios.DataGrid1.Item(Predios.DataGrid1.CurrentRowIndex, 1)
+        BasePSIP.TextBoxCul.Text = BasePS.DataGrid1.Item(BasePS.DataGrid1.CurrentRowIndex, 1)
         Dim adapter5 As New SqlCeDataAdapter
         Dim connection5 As New SqlCeConnection
         Dim command5 As New SqlCeCommand

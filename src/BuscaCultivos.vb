@@ -369,9 +369,8 @@ Public Class BuscaCultivos
     ''' two steps must stay in this order.
     ''' </summary>
     Public Sub limpiaGrid()
-        Dim dts As New DataSet
         Me.TextBoxNom.Text = ""
-        DataGrid1.DataSource = dts
+        DataGrid1.DataSource = New DataSet
     End Sub
     ''' <summary>
     ''' True shows and resets the year, period and notes fields that only the "Cultivo Anterior"
@@ -410,8 +409,7 @@ Public Class BuscaCultivos
     ''' form stays open.
     ''' </summary>
     Private Sub DataGrid1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DataGrid1.Click
-        Dim Cell As DataGridCell = DataGrid1.CurrentCell
-        If Cell.ColumnNumber = 0 And DataGrid1.CurrentCell.RowNumber = 0 Then
+        If DataGrid1.CurrentCell.ColumnNumber = 0 And DataGrid1.CurrentCell.RowNumber = 0 Then
 
             Try
                 Dim err As String = ""

@@ -17,7 +17,6 @@ Public Class Predios
             Dim db As New SqlCeConnection
             Dim cmd As New SqlCeCommand
             Dim ds As New DataSet
-            Dim ds2 As New DataSet
 
             db.ConnectionString = Login.coneccion1
 
@@ -201,7 +200,6 @@ Public Class Predios
             Dim db As New SqlCeConnection
             Dim cmd As New SqlCeCommand
             Dim ds As New DataSet
-            Dim ds2 As New DataSet
 
             EditarPredio.TextBoxCodigo.Text = DataGrid1(DataGrid1.CurrentRowIndex, 0)
 
