@@ -79,10 +79,10 @@ Public Class BaseNOT
         da.Fill(datset, 0, 10, "OCURRENCIA_VIGFIT_CULTIVO")
 
         BaseNOTVERI.DataGrid1.DataSource = datset.Tables(0)
-        Dim result As New DataGridTableStyle()
-        result.MappingName = "OCURRENCIA_VIGFIT_CULTIVO"
+        Dim tablestyle As New DataGridTableStyle()
+        tablestyle.MappingName = "OCURRENCIA_VIGFIT_CULTIVO"
         BaseNOTVERI.DataGrid1.TableStyles.Clear()
-        BaseNOTVERI.DataGrid1.TableStyles.Add(result)
+        BaseNOTVERI.DataGrid1.TableStyles.Add(tablestyle)
         ' Column styles are looked up by the column aliases in the SELECT, so renaming an alias
         ' breaks these lines.
         BaseNOTVERI.DataGrid1.TableStyles("OCURRENCIA_VIGFIT_CULTIVO").GridColumnStyles("Nº").Width = 22

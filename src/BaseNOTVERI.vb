@@ -87,7 +87,7 @@ Public Class BaseNOTVERI
             Verificacion.Text = "Registro Verificación E"
 
             ' -1 leaves a combo with no selection when no item matches.
-            Dim NumRegVeri As Integer = -1
+            Dim indice As Integer = -1
             Dim adapter As New SqlServerCe.SqlCeDataAdapter
             Dim conexion As New SqlServerCe.SqlCeConnection
             Dim comando1 As New SqlServerCe.SqlCeCommand
@@ -148,16 +148,16 @@ Public Class BaseNOTVERI
 
             ' Combo items end with their code, so EndsWith finds the stored code and the first
             ' match wins. Setting i to Count ends the loop early. An empty stored code matches
-            ' every item, so index 0 is selected; with no match NumRegVeri stays -1 and nothing is
+            ' every item, so index 0 is selected; with no match indice stays -1 and nothing is
             ' selected.
             For i = 0 To Verificacion.ComboBoxMedida.Items.Count - 1
                 If Verificacion.ComboBoxMedida.Items(i).ToString.EndsWith(dsOcuVegVeri.Tables(0).Rows(0).Item(24).ToString.Trim) Then
-                    NumRegVeri = i
+                    indice = i
                     i = Verificacion.ComboBoxMedida.Items.Count
                 End If
             Next
 
-            Verificacion.ComboBoxMedida.SelectedIndex = NumRegVeri
+            Verificacion.ComboBoxMedida.SelectedIndex = indice
 
 
             Verificacion.TextBoxCodCultAf.Text = dsOcuVegVeri.Tables(0).Rows(0).Item(1).ToString
@@ -191,14 +191,14 @@ Public Class BaseNOTVERI
                 Verificacion.ComboBoxVariedad.Items.Add(ds.Tables(0).Rows(i).Item(0).ToString + "                                                                " + ds.Tables(0).Rows(i).Item(1).ToString)
             Next
 
-            NumRegVeri = -1
+            indice = -1
             For i = 0 To Verificacion.ComboBoxVariedad.Items.Count - 1
                 If Verificacion.ComboBoxVariedad.Items(i).ToString.EndsWith(" " + dsOcuVegVeri.Tables(0).Rows(0).Item(2).ToString.Trim) Then
-                    NumRegVeri = i
+                    indice = i
                     i = Verificacion.ComboBoxVariedad.Items.Count
                 End If
             Next
-            Verificacion.ComboBoxVariedad.SelectedIndex = NumRegVeri
+            Verificacion.ComboBoxVariedad.SelectedIndex = indice
 
             'PERFIL_FENOLOGICO_VEGETAL()
             comando1.CommandText = "SELECT DES_NIVE_UNO, CODI_NIVE_UNO FROM PERFIL_FENOLOGICO_VEGETAL WHERE CODI_PERF_FEN=@cod"
@@ -212,14 +212,14 @@ Public Class BaseNOTVERI
                 Verificacion.ComboBoxFen.Items.Add(ds.Tables(0).Rows(i).Item(0).ToString + "                                        " + ds.Tables(0).Rows(i).Item(1).ToString)
             Next
 
-            NumRegVeri = -1
+            indice = -1
             For i = 0 To Verificacion.ComboBoxFen.Items.Count - 1
                 If Verificacion.ComboBoxFen.Items(i).ToString.EndsWith(" " + dsOcuVegVeri.Tables(0).Rows(0).Item(4).ToString.Trim) Then
-                    NumRegVeri = i
+                    indice = i
                     i = Verificacion.ComboBoxFen.Items.Count
                 End If
             Next
-            Verificacion.ComboBoxFen.SelectedIndex = NumRegVeri
+            Verificacion.ComboBoxFen.SelectedIndex = indice
 
 
             ' CDate on a null column throws and aborts the rest of the fill. Only the date at 404
@@ -297,14 +297,14 @@ Public Class BaseNOTVERI
             Verificacion.TextBoxPlaga.Text = ds.Tables(0).Rows(0).Item(0)
 
 
-            NumRegVeri = -1
+            indice = -1
             For i = 0 To Verificacion.ComboBoxOrgano.Items.Count - 1
                 If Verificacion.ComboBoxOrgano.Items(i).ToString.EndsWith(dsOcuVegVeri.Tables(0).Rows(0).Item(9).ToString.Trim) Then
-                    NumRegVeri = i
+                    indice = i
                     i = Verificacion.ComboBoxOrgano.Items.Count
                 End If
             Next
-            Verificacion.ComboBoxOrgano.SelectedIndex = NumRegVeri
+            Verificacion.ComboBoxOrgano.SelectedIndex = indice
             Me.Hide()
         Catch ex As Exception
             Verificacion.Hide()

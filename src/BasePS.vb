@@ -75,39 +75,39 @@ Public Class BasePS
         BasePSI.TextBoxPro.Text = Predios.TextBoxNomPro.Text
         BasePSI.TextBoxPre.Text = Predios.DataGrid1(Predios.DataGrid1.CurrentRowIndex, 1)
         BasePSI.TextBoxCul.Text = DataGrid1(DataGrid1.CurrentRowIndex, 1)
-        Dim sqlda5 As New SqlCeDataAdapter
-        Dim sqlcn5 As SqlCeConnection = New SqlCeConnection
-        Dim sqlcmd5 As New SqlCeCommand
-        Dim ds5 As New DataSet
-        sqlcn5.ConnectionString = Login.coneccion1
-        sqlcmd5.Connection = sqlcn5
-        sqlda5.SelectCommand = sqlcmd5
+        Dim sqlda As New SqlCeDataAdapter
+        Dim sqlcn As SqlCeConnection = New SqlCeConnection
+        Dim sqlcmd As New SqlCeCommand
+        Dim ds As New DataSet
+        sqlcn.ConnectionString = Login.coneccion1
+        sqlcmd.Connection = sqlcn
+        sqlda.SelectCommand = sqlcmd
 
-        sqlcmd5.CommandText = "SELECT " & _
-                              "CODI_SECU_SEC AS [Nº], " & _
-                              "FECH_SUPE_SUP AS Fecha, " & _
-                              "NOMBRE_RESPONSABLE as Ejecutor " & _
-                              "FROM PREDIO_PILOTO_SUPERVISION WHERE " & _
-                              "NUME_REGI_PRE=@regi " & _
-                              "AND CODI_SEDE_SED=@sede " & _
-                              "AND CODI_PROD_PRO=@prod " & _
-                              "AND CODI_PRED_PRE=@pred"
-        sqlcmd5.Parameters.AddWithValue("@regi", Convert.ToString(DataGrid1(DataGrid1.CurrentRowIndex, 0)))
+        sqlcmd.CommandText = "SELECT " & _
+                             "CODI_SECU_SEC AS [Nº], " & _
+                             "FECH_SUPE_SUP AS Fecha, " & _
+                             "NOMBRE_RESPONSABLE as Ejecutor " & _
+                             "FROM PREDIO_PILOTO_SUPERVISION WHERE " & _
+                             "NUME_REGI_PRE=@regi " & _
+                             "AND CODI_SEDE_SED=@sede " & _
+                             "AND CODI_PROD_PRO=@prod " & _
+                             "AND CODI_PRED_PRE=@pred"
+        sqlcmd.Parameters.AddWithValue("@regi", Convert.ToString(DataGrid1(DataGrid1.CurrentRowIndex, 0)))
         ' The site code is the first three characters of the combo text. Shorter text throws here.
-        sqlcmd5.Parameters.AddWithValue("@sede", Login.ComboBoxSede.Text.Substring(0, 3))
-        sqlcmd5.Parameters.AddWithValue("@prod", Predios.TextBoxCodPro.Text)
-        sqlcmd5.Parameters.AddWithValue("@pred", Convert.ToString(Predios.DataGrid1(Predios.DataGrid1.CurrentRowIndex, 0)))
-        ds5.Tables.Clear()
+        sqlcmd.Parameters.AddWithValue("@sede", Login.ComboBoxSede.Text.Substring(0, 3))
+        sqlcmd.Parameters.AddWithValue("@prod", Predios.TextBoxCodPro.Text)
+        sqlcmd.Parameters.AddWithValue("@pred", Convert.ToString(Predios.DataGrid1(Predios.DataGrid1.CurrentRowIndex, 0)))
+        ds.Tables.Clear()
         ' Loads at most 20 rows, starting at record 0, into a table named to match the MappingName
         ' below.
-        sqlda5.Fill(ds5, 0, 20, "PREDIO_PILOTO_SUPERVISION")
-        BasePSI.DataGrid1.DataSource = ds5.Tables(0)
+        sqlda.Fill(ds, 0, 20, "PREDIO_PILOTO_SUPERVISION")
+        BasePSI.DataGrid1.DataSource = ds.Tables(0)
 
-        Dim dgts4 As New DataGridTableStyle()
+        Dim tablestyle As New DataGridTableStyle()
         ' The style applies only while MappingName equals the table name given to Fill.
-        dgts4.MappingName = "PREDIO_PILOTO_SUPERVISION"
+        tablestyle.MappingName = "PREDIO_PILOTO_SUPERVISION"
         BasePSI.DataGrid1.TableStyles.Clear()
-        BasePSI.DataGrid1.TableStyles.Add(dgts4)
+        BasePSI.DataGrid1.TableStyles.Add(tablestyle)
         ' Column styles are looked up by the SELECT aliases, so renaming an alias means renaming
         ' it here too. The widths total 17 + 40 + 170 = 227.
         BasePSI.DataGrid1.TableStyles("PREDIO_PILOTO_SUPERVISION").GridColumnStyles("Nº").Width = 17

@@ -111,10 +111,10 @@ Public Class BasePSI
         ' below. If the names differ, the style is not applied.
         adapter5.Fill(dtset5, 0, 20, "PREDIO_PILOTO_SUPERVISON_DETA")
         BasePSIP.DataGrid1.DataSource = dtset5.Tables(0)
-        Dim GridTableStyle As New DataGridTableStyle
-        GridTableStyle.MappingName = "PREDIO_PILOTO_SUPERVISON_DETA"
+        Dim tablestyle As New DataGridTableStyle
+        tablestyle.MappingName = "PREDIO_PILOTO_SUPERVISON_DETA"
         BasePSIP.DataGrid1.TableStyles.Clear()
-        BasePSIP.DataGrid1.TableStyles.Add(GridTableStyle)
+        BasePSIP.DataGrid1.TableStyles.Add(tablestyle)
         ' The column style names must equal the AS aliases in the query above.
         BasePSIP.DataGrid1.TableStyles("PREDIO_PILOTO_SUPERVISON_DETA").GridColumnStyles.Item("Nº").Width = 17
         BasePSIP.DataGrid1.TableStyles("PREDIO_PILOTO_SUPERVISON_DETA").GridColumnStyles.Item("Plaga").Width = 200

@@ -73,15 +73,15 @@ Public Class BuscaCultivos
             ' result.
             adapter.Fill(dtset, 0, 100, "CATALOGO_CULTIVO1")
             DataGrid1.DataSource = dtset.Tables(0)
-            Dim ds As New DataGridTableStyle
-            ds.MappingName = "CATALOGO_CULTIVO1"
+            Dim tablestyle As New DataGridTableStyle
+            tablestyle.MappingName = "CATALOGO_CULTIVO1"
             Me.DataGrid1.TableStyles.Clear()
 
 
             ' The column styles below are looked up by the aliases in the SELECT, so an alias
             ' change there needs the same change here. A name that is not found throws, and the
             ' empty Catch skips the remaining widths.
-            DataGrid1.TableStyles.Add(ds)
+            DataGrid1.TableStyles.Add(tablestyle)
 
             ' Width 1 hides the code and profile columns but keeps them in the row. The copy
             ' handlers read cells by position: 0 code, 1 scientific name, 2 common name, 3
@@ -293,11 +293,11 @@ Public Class BuscaCultivos
             dtset.Tables.Clear()
             adapter.Fill(dtset, 0, 100, "CATALOGO_CULTIVO1")
             DataGrid1.DataSource = dtset.Tables(0)
-            Dim ds As New DataGridTableStyle
-            ds.MappingName = "CATALOGO_CULTIVO1"
+            Dim tablestyle As New DataGridTableStyle
+            tablestyle.MappingName = "CATALOGO_CULTIVO1"
             Me.DataGrid1.TableStyles.Clear()
 
-            DataGrid1.TableStyles.Add(ds)
+            DataGrid1.TableStyles.Add(tablestyle)
 
             ' This path aliases the code as "Cod." and shows it 35 pixels wide, while the button
             ' and combo paths use "Codigo". The width lookups must match the alias of the query
