@@ -161,7 +161,7 @@ Public Class Predios
 
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModulo.Click
+    Private Sub ButtonModulo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonModulo.Click
         Try
             ' The action depends on the button caption, which must match one of these strings
             ' exactly.
