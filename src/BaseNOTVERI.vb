@@ -222,8 +222,8 @@ Public Class BaseNOTVERI
             Verificacion.ComboBoxFen.SelectedIndex = indice
 
 
-            ' CDate on a null column throws and aborts the rest of the fill. Only the date at 404
-            ' has its own fallback.
+            ' CDate on a null column throws and aborts the rest of the fill. Only DateTimePickerMF's
+            ' date, below, has its own fallback.
             Verificacion.DateTimePickerSiem.Value = CDate(dsOcuVegVeri.Tables(0).Rows(0).Item(3))
             Verificacion.TextBoxAreaT.Text = dsOcuVegVeri.Tables(0).Rows(0).Item(5).ToString
             Verificacion.TextBoxAfecA.Text = dsOcuVegVeri.Tables(0).Rows(0).Item(6).ToString
